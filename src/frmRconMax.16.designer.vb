@@ -1,0 +1,4 @@
+Partial Class frmRconMax
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmRconMax
+    Inherits System.Windows.Forms.Form
+
+End Class
