@@ -617,7 +617,7 @@ Partial Class frmRconMax
     Friend WithEvents lblMessagesFreq As System.Windows.Forms.Label
     Friend WithEvents txtMessagesFreq As System.Windows.Forms.TextBox
     Public AutoCompleteForSendCommand As System.Windows.Forms.AutoCompleteStringCollection
-    Private MyToolTip As System.Windows.Forms.ToolTip
+    Private MyToolTip As New System.Windows.Forms.ToolTip
 
 
 End Class

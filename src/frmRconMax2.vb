@@ -732,8 +732,104 @@ Partial Public Class frmRconMax
 
     End Sub
 
+    ''' <summary>
+    ''' The clicked file becomes the language, kept in sFileLanguage and My.Settings. English is
+    ''' loaded first and the chosen file on top of it, as frmRconMax_Load does.
+    ''' </summary>
     Private Sub LanguageMenu_OnClick(sender As Object, e As EventArgs)
+        Dim MyMenuItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
 
+        sFileLanguage = MyMenuItem.Name
+        My.Settings.sFileLanguage = sFileLanguage
+
+        If sFileLanguage <> "english.max" Then Call Load_Language(sFolderLanguage & "english.max")
+        Call Load_Language(sFolderLanguage & sFileLanguage)
+
+        For Each MyItem As ToolStripMenuItem In menuLanguages.DropDownItems
+            MyItem.Checked = MyItem Is MyMenuItem
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' One item under the Languages menu for each .max file in the language folder, named after
+    ''' the file. The current language is checked.
+    ''' </summary>
+    Private Sub Build_Language_Menu()
+        Dim MyMenuItem As ToolStripMenuItem
+
+        menuLanguages.DropDownItems.Clear()
+        For Each sFile As String In Directory.GetFiles(sFolderLanguage, "*.max")
+            MyMenuItem = New ToolStripMenuItem(Path.GetFileNameWithoutExtension(sFile), Nothing, AddressOf LanguageMenu_OnClick)
+            MyMenuItem.Name = Path.GetFileName(sFile)
+            MyMenuItem.Checked = MyMenuItem.Name = sFileLanguage
+            menuLanguages.DropDownItems.Add(MyMenuItem)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads this form's rows from Language_Data and applies each TextValue to the control or menu
+    ''' item of that name, after the pattern of frmServer.Load_Language: "tooltip" rows set the
+    ''' tooltip, other rows the Text, and labels get a colon. Null or empty values are skipped.
+    ''' </summary>
+    Private Sub Load_Language(ByVal sDataBasePath As String)
+        Dim sControlName As String = ""
+        Dim sTextType As String = ""
+        Dim sTextValue As String = ""
+
+        Open_Database(sDataBasePath)
+
+        MyCommand = New OleDb.OleDbCommand("SELECT ControlName, TextType, TextValue FROM Language_Data WHERE FormName = ?", MyConnection)
+        MyCommand.Parameters.AddWithValue("@FormName", Me.Name)
+        MyDataReader = MyCommand.ExecuteReader
+
+        While MyDataReader.Read = True
+            If IsDBNull(MyDataReader.Item("TextValue")) Then Continue While
+            sTextValue = CStr(MyDataReader.Item("TextValue")).Replace("<CR>", ControlChars.NewLine)
+            If sTextValue = "" Then Continue While
+            sControlName = CStr(MyDataReader.Item("ControlName"))
+            sTextType = CStr(MyDataReader.Item("TextType"))
+
+            For Each c As Control In Me.Controls.Find(sControlName, True)
+                If sTextType = "tooltip" Then
+                    MyToolTip.SetToolTip(c, sTextValue)
+                ElseIf TypeOf c Is Label Then
+                    c.Text = sTextValue & ":"
+                Else
+                    c.Text = sTextValue
+                End If
+            Next
+
+            For Each MyStrip As ToolStrip In New ToolStrip() {msMax, ssMax, MenuCtxtNotify, MenuMapsPic}
+                For Each MyItem As ToolStripItem In MyStrip.Items.Find(sControlName, True)
+                    If sTextType = "tooltip" Then
+                        MyItem.ToolTipText = sTextValue
+                    Else
+                        MyItem.Text = sTextValue
+                    End If
+                Next
+            Next
+        End While
+        MyDataReader.Close()
+
+        MyToolTip.Active = bUseToolTips
+
+        Close_Database()
+    End Sub
+
+    ''' <summary>
+    ''' The one way out of the program: keeps the window size, place and splitter, stops PBUCON,
+    ''' closes the socket and the data file, then exits. FormClosing lets only this exit through.
+    ''' </summary>
+    Private Sub menuFileExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuFileExit.Click
+        My.Settings.frmRconMaxSize = Me.Size
+        My.Settings.frmRconMaxPoint = Me.Location
+        My.Settings.scConnectSplitterDistance = scConnect.SplitterDistance
+
+        Kill_PBUCON()
+        Socket_Close_Connection()
+        Close_DataFile_Database()
+
+        Application.Exit()
     End Sub
 
 #End Region

@@ -63,6 +63,7 @@ Module modGlobal
     Public sFolderLanguage As String = ""
     Public sFileLanguage As String = ""
     Public sFoldersServer As String = ""
+    Public sFoldersServerName As String = ""
     Public sFolderDataFile As String = ""
     ''' <summary>
     ''' sDbName is a constant, so this initializer does not depend on field order.
