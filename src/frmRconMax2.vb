@@ -775,6 +775,11 @@ Partial Public Class frmRconMax
         Dim sControlName As String = ""
         Dim sTextType As String = ""
         Dim sTextValue As String = ""
+        Dim MenuItems As New List(Of ToolStripItem)
+
+        For Each MyStrip As ToolStrip In New ToolStrip() {msMax, ssMax, MenuCtxtNotify, MenuMapsPic}
+            MenuItems.AddRange(All_Menu_Items(MyStrip.Items))
+        Next
 
         Open_Database(sDataBasePath)
 
@@ -799,14 +804,12 @@ Partial Public Class frmRconMax
                 End If
             Next
 
-            For Each MyStrip As ToolStrip In New ToolStrip() {msMax, ssMax, MenuCtxtNotify, MenuMapsPic}
-                For Each MyItem As ToolStripItem In MyStrip.Items.Find(sControlName, True)
-                    If sTextType = "tooltip" Then
-                        MyItem.ToolTipText = sTextValue
-                    Else
-                        MyItem.Text = sTextValue
-                    End If
-                Next
+            For Each MyItem As ToolStripItem In MenuItems.Where(Function(Item) Item.Name = sControlName)
+                If sTextType = "tooltip" Then
+                    MyItem.ToolTipText = sTextValue
+                Else
+                    MyItem.Text = sTextValue
+                End If
             Next
         End While
         MyDataReader.Close()
@@ -815,6 +818,19 @@ Partial Public Class frmRconMax
 
         Close_Database()
     End Sub
+
+    ''' <summary>
+    ''' These items and every item of their drop-downs, for Load_Language.
+    ''' </summary>
+    Private Function All_Menu_Items(ByVal Items As ToolStripItemCollection) As List(Of ToolStripItem)
+        Dim MyItems As New List(Of ToolStripItem)
+
+        For Each MyItem As ToolStripItem In Items
+            MyItems.Add(MyItem)
+            If TypeOf MyItem Is ToolStripDropDownItem Then MyItems.AddRange(All_Menu_Items(DirectCast(MyItem, ToolStripDropDownItem).DropDownItems))
+        Next
+        Return MyItems
+    End Function
 
     ''' <summary>
     ''' The one way out of the program: keeps the window size, place and splitter, stops PBUCON,

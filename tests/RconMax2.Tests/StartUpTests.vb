@@ -1,0 +1,48 @@
+Imports Mono.Data.Sqlite
+
+<Collection("Program")>
+Public Class StartUpTests
+
+    <Fact>
+    Public Sub Start_Opens_The_Main_Form_Unregistered_With_Its_Language()
+        Assert.Equal("RconMax(WW) - UnRegistered", [Get](Function() Main.Text))
+        Assert.Equal("Connect to the selected server", [Get](Function() MainToolTip.GetToolTip(Main.cmdConnectConnect)))
+        Assert.True([Get](Function() DirectCast(Main.menuLanguages.DropDownItems("english.max"), ToolStripMenuItem).Checked))
+        Assert.Contains("Finished", [Get](Function() Main.lbSettingsStatusInfo.Items(Main.lbSettingsStatusInfo.Items.Count - 1).ToString))
+        Assert.False(modGlobal.bRegistered)
+    End Sub
+
+    <Fact>
+    Public Sub A_Language_Chosen_From_The_Menu_Is_Loaded_Over_English_Checked_And_Kept()
+        Dim sFile As String = Path.Combine(ProgramFixture.Home, "RconMax", "Languages", "test.max")
+        Using MyConnection As New SqliteConnection("Data Source=" & sFile)
+            MyConnection.Open()
+            Using MyCommand As New SqliteCommand("CREATE TABLE Language_Data (FormName, ControlName, TextType, TextValue);" &
+                "INSERT INTO Language_Data VALUES ('frmRconMax', 'cmdConnectConnect', 'tooltip', 'Test tooltip')," &
+                "('frmRconMax', 'menuFileExit', 'text', 'Test exit'), ('frmRconMax', 'lblConnectCurrentServer', 'text', 'Test label')", MyConnection)
+                MyCommand.ExecuteNonQuery()
+            End Using
+        End Using
+        CallPrivate(Main, "Build_Language_Menu")
+
+        Click([Get](Function() Main.menuLanguages.DropDownItems("test.max")))
+
+        Assert.Equal("Test tooltip", [Get](Function() MainToolTip.GetToolTip(Main.cmdConnectConnect)))
+        Assert.Equal("Test exit", [Get](Function() Main.menuFileExit.Text))
+        Assert.Equal("Test label:", [Get](Function() Main.lblConnectCurrentServer.Text))
+        Assert.True([Get](Function() DirectCast(Main.menuLanguages.DropDownItems("test.max"), ToolStripMenuItem).Checked))
+        Assert.False([Get](Function() DirectCast(Main.menuLanguages.DropDownItems("english.max"), ToolStripMenuItem).Checked))
+        Assert.Equal("test.max", RconMax2.My.MySettings.Default.sFileLanguage)
+
+        Click([Get](Function() Main.menuLanguages.DropDownItems("english.max")))
+        Assert.Equal("Connect to the selected server", [Get](Function() MainToolTip.GetToolTip(Main.cmdConnectConnect)))
+        Assert.Equal("english.max", modGlobal.sFileLanguage)
+    End Sub
+
+    Private ReadOnly Property MainToolTip As ToolTip
+        Get
+            Return DirectCast(PrivateField(Main, "MyToolTip"), ToolTip)
+        End Get
+    End Property
+
+End Class
