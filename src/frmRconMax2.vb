@@ -850,6 +850,130 @@ Partial Public Class frmRconMax
 
 #End Region
 
+#Region "Servers"
+
+    ''' <summary>
+    ''' Makes the chosen server the current one. An IP, Port or Password node stands for its server,
+    ''' and the top branch selects nothing. PBUCON of the previous server is stopped, then this
+    ''' server's files are loaded as their own loaders and buttons load them.
+    ''' </summary>
+    Private Sub tvMyServers_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvMyServers.AfterSelect
+        Const sProcName As String = "Select Server"
+        Dim sMsg As String = ""
+        Dim sErr As String = ""
+        Dim oServerNode As TreeNode = e.Node
+        Dim sValue As String
+
+        On Error GoTo ERROR_OUT
+
+        If oServerNode.Parent IsNot Nothing Then oServerNode = oServerNode.Parent
+        If oServerNode.Index = 0 Then Exit Sub
+
+        Kill_PBUCON()
+
+        ' The node reads "N - Name", and its children "IP - x", "Port - x" and "Password - x".
+        sCurrentServerNumber = Mid(oServerNode.Text, 1, InStr(oServerNode.Text, " - ") - 1)
+        sCurrentServerName = Mid(oServerNode.Text, InStr(oServerNode.Text, " - ") + 3)
+        For Each oChild As TreeNode In oServerNode.Nodes
+            sValue = Mid(oChild.Text, InStr(oChild.Text, " - ") + 3)
+            Select Case Mid(oChild.Text, 1, InStr(oChild.Text, " - ") - 1)
+                Case "IP"
+                    sCurrentServerIP = sValue
+                Case "Port"
+                    sCurrentServerPort = sValue
+                Case "Password"
+                    sCurrentServerRconPassword = sValue
+            End Select
+        Next
+
+        sCurrentServerFileName = sFoldersServer & sCurrentServerNumber & ".txt"
+        sFolderServerCurrent = sFoldersServer & "Server_" & sCurrentServerNumber & "\"
+        sFolderUserMaps = sFolderServerCurrent & "maps\"
+        lblConnectCurrentServer.Text = sCurrentServerName
+
+        LCM_Settings_Read_File()
+        General_Settings_Read_File()
+        Player_Quick_Messages_Read_File()
+        cmdMessagesLoadMessageFile_Click(Me, e)
+        cmdLcmBadWordsReload_Click(Me, e)
+        cmdLcmGoodWordsReload_Click(Me, e)
+        cmdRaLoad_Click(Me, e)
+
+        Exit Sub
+
+ERROR_OUT:
+
+        sErr = "ERROR - " & Err.Number & " " & Err.Description
+        Write_To_Error_Log(sProcName, sErr, sMsg)
+
+        sMsg = "There was an error during the " & sProcName & " process."
+        sMsg = sMsg & vbNewLine & "If it persists please check the " & sAppName & " Wiki for help"
+        sMsg = sMsg & vbNewLine & "You may also go to the support " & sAppName & " forum for help."
+
+        MsgBox(sMsg, MsgBoxStyle.Exclamation, sAppName)
+
+    End Sub
+
+    Private Sub menuServerAddServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuServerAddServer.Click
+        sServerMaintenance = "ADD"
+        frmServer.ShowDialog()
+        Build_Server_List_Tree()
+    End Sub
+
+    Private Sub menuServerEditServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuServerEditServer.Click
+        If sCurrentServerFileName.Length = 0 Then
+            MsgBox("You must select a server to edit.", MsgBoxStyle.Exclamation, sAppName)
+            Exit Sub
+        End If
+        sServerMaintenance = "EDIT"
+        frmServer.ShowDialog()
+        lblConnectCurrentServer.Text = sCurrentServerName
+        Build_Server_List_Tree()
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the current server's file and its Server_n folder, since Create_Server_File reuses
+    ''' the lowest free number and a kept folder would hand its settings to the next server added.
+    ''' </summary>
+    Private Sub menuServerDeleteServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuServerDeleteServer.Click
+        If sCurrentServerFileName.Length = 0 Then
+            MsgBox("You must select a server to delete.", MsgBoxStyle.Exclamation, sAppName)
+            Exit Sub
+        End If
+        If MsgBox("Delete the server " & sCurrentServerName & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, sAppName) <> MsgBoxResult.Yes Then Exit Sub
+
+        File.Delete(sCurrentServerFileName)
+        If Directory.Exists(sFolderServerCurrent) Then Directory.Delete(sFolderServerCurrent, True)
+
+        sCurrentServerNumber = "?"
+        sCurrentServerFileName = ""
+        sCurrentServerName = ""
+        sCurrentServerIP = ""
+        sCurrentServerPort = ""
+        sCurrentServerRconPassword = ""
+        sFolderServerCurrent = ""
+        lblConnectCurrentServer.Text = "Choose A Server"
+
+        Build_Server_List_Tree()
+    End Sub
+
+    Private Sub menuSettingsUseToopTips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuSettingsUseToopTips.Click
+        bUseToolTips = Not bUseToolTips
+        menuSettingsUseToopTips.Checked = bUseToolTips
+        My.Settings.bUseToolTips = bUseToolTips
+        MyToolTip.Active = bUseToolTips
+    End Sub
+
+    Private Sub sslRconMax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sslRconMax.Click
+        System.Diagnostics.Process.Start(sRconMaxWebAddress)
+    End Sub
+
+    Private Sub sslSponsor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sslSponsor.Click
+        System.Diagnostics.Process.Start(sSponsorsWebAddress)
+    End Sub
+
+#End Region
+
 #Region "Build Server Tree List"
 
     Private Sub Build_Server_List_Tree()
@@ -896,11 +1020,11 @@ Partial Public Class frmRconMax
         For Each sFile In sFiles
 
             ' InStrRev gives a 1-based position, so Remove(0, pos) drops everything up to and
-            ' including the last dot or backslash. For "...\3.txt" the type is "txt" and the name
-            ' becomes "3.txt", then "3" once the extension is replaced. With no dot, InStrRev
-            ' returns 0 and the whole path is kept as the type, so the file is skipped below.
+            ' including the last dot. For "...\3.txt" the type is "txt" and the name is "3.txt",
+            ' on any system's separator, then "3" once the extension is replaced. With no dot,
+            ' InStrRev returns 0 and the whole path is kept as the type, so the file is skipped below.
             sFileType = sFile.Remove(0, InStrRev(sFile, "."))
-            sFileName = sFile.Remove(0, InStrRev(sFile, "\"))
+            sFileName = Path.GetFileName(sFile)
 
             sFileName = sFileName.Replace("." & sFileType, "")
 

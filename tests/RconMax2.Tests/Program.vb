@@ -4,7 +4,7 @@ Imports System.Threading
 ''' <summary>
 ''' Starts the program once for all tests, as My.Application does: its own home folders, then the
 ''' default instance of frmRconMax run on a UI thread of its own. A watcher closes the splash
-''' screen and every message box the program opens, keeping the message texts.
+''' screen and every message box the program opens, answering Yes and keeping the message texts.
 ''' </summary>
 Public Class ProgramFixture
 
@@ -62,7 +62,8 @@ Public Class ProgramFixture
                 SyncLock Messages
                     Messages.Add(CStr(OpenForm.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(OpenForm)))
                 End SyncLock
-                OpenForm.Close()
+                ' Yes answers a question box; an OK box just closes.
+                OpenForm.DialogResult = DialogResult.Yes
             End If
         Next
     End Sub
