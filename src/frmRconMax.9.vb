@@ -98,6 +98,53 @@ Partial Public Class frmRconMax
         End If
         Call Process_Rx_Data()
     End Sub
+
+    ''' <summary>
+    ''' The main timer: the clock, the connected state and how long it has lasted, the keepalive after
+    ''' a quiet spell, the auto messages in turn and the next map announcement.
+    ''' </summary>
+    Private Sub tmrMax_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMax.Tick
+        ' Seconds without a message before a keepalive is sent.
+        Const iKeepAliveAfter As Integer = 60
+        Dim tsConnected As TimeSpan
+
+        sslSystemTime.Text = Now.ToLongTimeString
+
+        ' A reply has arrived (2) after connecting; a wrong password drops the state to 0.
+        ' dConnectTime is cleared once the disconnect is shown, so it is shown once.
+        Select Case iAmIConnected
+            Case 2
+                iAmIConnected = 3
+                dConnectTime = Now
+                pbConnect.Image = My.Resources.connecttoserver
+            Case 0
+                If dConnectTime <> Nothing Then
+                    dConnectTime = Nothing
+                    pbConnect.Image = My.Resources.disconnect
+                    sslConnectionDuration.Text = "0d 0h 0m 0s"
+                End If
+        End Select
+        If iAmIConnected <> 3 Then Exit Sub
+
+        tsConnected = Now - dConnectTime
+        sslConnectionDuration.Text = tsConnected.Days & "d " & tsConnected.Hours & "h " & tsConnected.Minutes & "m " & tsConnected.Seconds & "s"
+
+        If (Now - dLastMessageTime).TotalSeconds >= iKeepAliveAfter Then Socket_Send_Message("keepalive")
+
+        ' iAutoMessageTotal is the last index of sAutoMessages, so the turn wraps after it.
+        If bAutoMessagesEnabled And sAutoMessages IsNot Nothing AndAlso (Now - dAutoMessageLastRun).TotalSeconds >= iAutoMessageFreq Then
+            dAutoMessageLastRun = Now
+            If CStr(sAutoMessages(iAutoMessageNext)).Trim <> "" Then Socket_Send_Message("say " & CStr(sAutoMessages(iAutoMessageNext)).Trim)
+            iAutoMessageNext += 1
+            If iAutoMessageNext > iAutoMessageTotal Then iAutoMessageNext = 0
+        End If
+
+        ' The reply to sv_maprotationcurrent is what says the next map (modProcessRxData).
+        If bNextMapAnnounce AndAlso (Now - dNextMapLastAnnounced).TotalMinutes >= iNextMapAnnounceFreq Then
+            dNextMapLastAnnounced = Now
+            Socket_Send_Message("sv_maprotationcurrent")
+        End If
+    End Sub
 #End Region
 #Region "Server --------------------------------------------------------------------"
     Private Sub cmdServerGenGetAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdServerGenGetAll.Click

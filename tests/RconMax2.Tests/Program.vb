@@ -7,10 +7,20 @@ Imports System.Threading
 ''' screen and every message box the program opens, answering Yes and keeping the message texts.
 ''' </summary>
 Public Class ProgramFixture
+    Implements IDisposable
 
     Public Shared Home As String
     Public Shared Form As frmRconMax
     Public Shared ReadOnly Messages As New List(Of String)
+    Private Shared MyGameServer As StandIn
+
+    ''' <summary>The game-server stand-in on loopback, started on first use.</summary>
+    Public Shared ReadOnly Property GameServer As StandIn
+        Get
+            If MyGameServer Is Nothing Then MyGameServer = New StandIn("GameServer.exe", StandIn.Free_Port.ToString, "secret")
+            Return MyGameServer
+        End Get
+    End Property
 
     Public Sub New()
         ' test.runsettings points HOME and XDG_DATA_HOME into this folder; each run starts it empty.
@@ -42,6 +52,10 @@ Public Class ProgramFixture
         Watcher.Start()
 
         If Not Ready.WaitOne(120000) Then Throw New TimeoutException("The main form did not open.")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If MyGameServer IsNot Nothing Then MyGameServer.Dispose()
     End Sub
 
     Private Sub Close_Dialogs()

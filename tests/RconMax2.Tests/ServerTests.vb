@@ -17,7 +17,8 @@ Public Class ServerTests
                 Dialog.txtServerRconPassword.Text = sPassword
             End Sub)
         Click(Dialog.cmdOK)
-        Assert.True(WaitUntil(Function() Not Application.OpenForms.OfType(Of frmServer).Any))
+        ' The tree is rebuilt once the dialog has closed.
+        Assert.True(WaitUntil(Function() Server_Node(sName) IsNot Nothing))
     End Sub
 
     ''' <summary>Selects the server of that name in the tree, which makes it the current one.</summary>
@@ -26,7 +27,7 @@ Public Class ServerTests
     End Sub
 
     Public Shared Function Server_Node(ByVal sName As String) As TreeNode
-        Return [Get](Function() Main.tvMyServers.Nodes.Cast(Of TreeNode).FirstOrDefault(Function(Node) Node.Text.EndsWith(" - " & sName)))
+        Return [Get](Function() Main.tvMyServers.Nodes.Cast(Of TreeNode).FirstOrDefault(Function(Node) Node.Text.EndsWith(" - " & sName) AndAlso Not Application.OpenForms.OfType(Of frmServer).Any))
     End Function
 
     Private Shared Function Server_Folder(ByVal sNumber As String) As String
