@@ -226,9 +226,9 @@ catchError:
         Dim bLock As Boolean = Not (chkAutoUpdatePlayerList.Checked)
         bPlayerListAutoUpdate = chkAutoUpdatePlayerList.Checked
         My.Settings.bPlayerListAutoUpdate = bPlayerListAutoUpdate
-        tmrPlayerData.Enabled = bPlayerListAutoUpdate
-        ' The combo value is in seconds: 30 gives 30000 ms. Only the interval of tmrPlayerUpdate
-        ' is set here.
+        tmrPlayerUpdate.Enabled = bPlayerListAutoUpdate
+        ' The combo value is in seconds: 30 gives 30000 ms. Each tmrPlayerUpdate tick polls the
+        ' server and switches tmrPlayerData on to process the reply.
         tmrPlayerUpdate.Interval = (iPlayerListUpdateInterval * 1000)
     End Sub
 

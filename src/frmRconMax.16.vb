@@ -6,7 +6,7 @@ Partial Public Class frmRconMax
 
 
     Private Sub cmdGameTypeSendAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGameTypeSendAll.Click
-        ' This counts every flagged setting across all six game types, up to 67. The counting
+        ' This counts every flagged setting across all eight game types, up to 91. The counting
         ' order differs from the sending order below; only the two totals have to agree.
         Dim LoopC As Integer = 0
         ' The wait cursor is restored only at the end of this method. There is no Try/Finally, so
@@ -118,11 +118,7 @@ Partial Public Class frmRconMax
         If DC.txtGameTypeSdWaveRespawnDelay = True Then
             LoopC += 1
         End If
-        ' This is the same flag as the earlier SdRoundLimit check, and it is counted again on
-        ' purpose. Two sends further down are gated on this one flag, so both counts are needed
-        ' for LoopC to match the increments. Remove this count only together with one of those two
-        ' sends.
-        If DC.txtGameTypeSdRoundLimit = True Then
+        If DC.txtGameTypeSdRoundSwitch = True Then
             LoopC += 1
         End If
         If DC.cmbGameTypeSdMultiBomb = True Then
@@ -227,6 +223,78 @@ Partial Public Class frmRconMax
         If DC.txtGameTypedomWaveRespawnDelay = True Then
             LoopC += 1
         End If
+        If DC.txtGameTypeCtfScoreLimit = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfGlobalBattleChatterProbability = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfNumberOfLives = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfPlayerRespawnDelay = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfRoundLimit = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfTimeLimit = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfWaveRespawnDelay = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfRoundSwitch = True Then
+            LoopC += 1
+        End If
+        If DC.cmbGameTypeCtfEnemyCarrier = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfFlagRespawnTime = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfIdleFlagReturnTime = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeCtfTouchReturn = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabScoreLimit = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabGlobalBattleChatterProbability = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabNumberOfLives = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabPlayerRespawnDelay = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabRoundLimit = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabTimeLimit = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabWaveRespawnDelay = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabRoundSwitch = True Then
+            LoopC += 1
+        End If
+        If DC.cmbGameTypeSabHotPotato = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabPlantTime = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabBombTimer = True Then
+            LoopC += 1
+        End If
+        If DC.txtGameTypeSabDefuseTime = True Then
+            LoopC += 1
+        End If
         ' With nothing flagged, no command is sent and DC.ReSet_GameTypes is not called. The bar
         ' is still shown full and green below, using whatever Maximum an earlier run left.
         If LoopC <> 0 Then
@@ -238,10 +306,9 @@ Partial Public Class frmRconMax
             ' LoopC must equal the number of gated sends below, because each send adds one to
             ' Value. A flag counted here but not sent leaves the bar short of Maximum, and a send
             ' that is not counted pushes Value past Maximum. For example, if only the Sd round
-            ' limit and Tdm time limit flags are set, LoopC is 3, because the round limit flag is
-            ' counted twice, and three sends follow.
+            ' limit and Tdm time limit flags are set, LoopC is 2, and two sends follow.
             sslProgress.Maximum = LoopC
-            ' Sends go out in game-type order: Sd, dom, dm, Tdm, Koth, then Twar, with one command
+            ' Sends go out in game-type order: Sd, dom, dm, Tdm, Koth, Twar, Ctf, then Sab, with one command
             ' per flagged control. The text is placed between double quotes exactly as typed. With
             ' 75 in the box the server gets scr_sd_scorelimit "75", and an empty box sends an
             ' empty pair of quotes.
@@ -280,11 +347,9 @@ Partial Public Class frmRconMax
                 Socket_Send_Message("scr_sd_waverespawndelay """ & txtGameTypeSdWaveRespawnDelay.Text & """")
                 sslProgress.Value += 1
             End If
-            ' This is the second send keyed on the Sd round limit flag, and it matches that flag's
-            ' second count above.
-            If DC.txtGameTypeSdRoundLimit = True Then
+            If DC.txtGameTypeSdRoundSwitch = True Then
                 '' Send Value
-                Socket_Send_Message("scr_sd_roundswitch """ & txtGameTypeSdRoundLimit.Text & """")
+                Socket_Send_Message("scr_sd_roundswitch """ & txtGameTypeSdRoundSwitch.Text & """")
                 sslProgress.Value += 1
             End If
             If DC.cmbGameTypeSdMultiBomb = True Then
@@ -592,6 +657,126 @@ Partial Public Class frmRconMax
             If DC.txtGameTypeTwarSpawnPointFacingAngle = True Then
                 '' Send Value
                 Socket_Send_Message("twar_spawnPointFacingAngle """ & txtGameTypeTwarSpawnPointFacingAngle.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfScoreLimit = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_scorelimit """ & txtGameTypeCtfScoreLimit.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfGlobalBattleChatterProbability = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_globalbattlechatterprobability """ & txtGameTypeCtfGlobalBattleChatterProbability.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfNumberOfLives = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_numlives """ & txtGameTypeCtfNumberOfLives.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfPlayerRespawnDelay = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_playerrespawndelay """ & txtGameTypeCtfPlayerRespawnDelay.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfRoundLimit = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_roundlimit """ & txtGameTypeCtfRoundLimit.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfTimeLimit = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_timelimit """ & txtGameTypeCtfTimeLimit.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfWaveRespawnDelay = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_waverespawndelay """ & txtGameTypeCtfWaveRespawnDelay.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfRoundSwitch = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_roundswitch """ & txtGameTypeCtfRoundSwitch.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.cmbGameTypeCtfEnemyCarrier = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_enemycarriervisible """ & cmbGameTypeCtfEnemyCarrier.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfFlagRespawnTime = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_flagrespawntime """ & txtGameTypeCtfFlagRespawnTime.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfIdleFlagReturnTime = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_idleflagreturntime """ & txtGameTypeCtfIdleFlagReturnTime.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeCtfTouchReturn = True Then
+                '' Send Value
+                Socket_Send_Message("scr_ctf_touchreturn """ & txtGameTypeCtfTouchReturn.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabScoreLimit = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_scorelimit """ & txtGameTypeSabScoreLimit.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabGlobalBattleChatterProbability = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_globalbattlechatterprobability """ & txtGameTypeSabGlobalBattleChatterProbability.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabNumberOfLives = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_numlives """ & txtGameTypeSabNumberOfLives.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabPlayerRespawnDelay = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_playerrespawndelay """ & txtGameTypeSabPlayerRespawnDelay.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabRoundLimit = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_roundlimit """ & txtGameTypeSabRoundLimit.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabTimeLimit = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_timelimit """ & txtGameTypeSabTimeLimit.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabWaveRespawnDelay = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_waverespawndelay """ & txtGameTypeSabWaveRespawnDelay.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabRoundSwitch = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_roundswitch """ & txtGameTypeSabRoundSwitch.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.cmbGameTypeSabHotPotato = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_hotpotato """ & cmbGameTypeSabHotPotato.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabPlantTime = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_planttime """ & txtGameTypeSabPlantTime.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabBombTimer = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_bombtimer """ & txtGameTypeSabBombTimer.Text & """")
+                sslProgress.Value += 1
+            End If
+            If DC.txtGameTypeSabDefuseTime = True Then
+                '' Send Value
+                Socket_Send_Message("scr_sab_defusetime """ & txtGameTypeSabDefuseTime.Text & """")
                 sslProgress.Value += 1
             End If
             '' RE SET

@@ -308,10 +308,9 @@ Module modProcessRxData
                                                 For iX = 0 To frmRconMax.lbMaps.Items.Count - 1
                                                     frmRconMax.lbMaps.SelectedIndex = iX
                                                     sMap = frmRconMax.lbMaps.SelectedItem.ToString()
-                                                    ' The fallback looks for the literal text "Unknow
-                                                    ' Map". The list item must contain exactly that
-                                                    ' spelling to be chosen.
-                                                    If InStr(sMap, "Unknow Map") > 0 Then
+                                                    ' The fallback looks for the literal text "Unknown
+                                                    ' Map", the list's own item.
+                                                    If InStr(sMap, "Unknown Map") > 0 Then
                                                         frmRconMax.lbMaps.SelectedItem = iX
                                                         Exit For
                                                     End If

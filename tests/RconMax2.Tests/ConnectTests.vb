@@ -76,7 +76,7 @@ Public Class ConnectTests
         End Try
         Assert.False(modGlobal.bAutoMessagesEnabled)
 
-        ConnectTests.Console_Command("sv_maprotationcurrent ""gametype dm map mp_castle""", "")
+        Server.Rcon("sv_maprotationcurrent ""gametype dm map mp_castle""")
         iMark = Server.Mark
         Run(Sub()
                 modGlobal.bNextMapAnnounce = True

@@ -23,9 +23,10 @@ Public Class ProgramFixture
     End Property
 
     Public Sub New()
-        ' test.runsettings points HOME and XDG_DATA_HOME into this folder; each run starts it empty.
+        ' test.runsettings points HOME and XDG_DATA_HOME at folders of their own; each run starts them empty.
         Home = Environment.GetEnvironmentVariable("HOME")
         If Directory.Exists(Home) Then Directory.Delete(Home, True)
+        If Directory.Exists(Environment.GetEnvironmentVariable("XDG_DATA_HOME")) Then Directory.Delete(Environment.GetEnvironmentVariable("XDG_DATA_HOME"), True)
         ' The program copies its shipped files from beside the entry assembly, which here is the
         ' test host, so they are put in its user folders first, as that copy would.
         For Each sFolder As String() In {({"Languages", "Languages"}), ({"DataFile", "DataFile"}), ({"pbucon", "Pbucon"})}
@@ -36,6 +37,9 @@ Public Class ProgramFixture
                 File.Copy(sFile, Path.Combine(Home, "RconMax", sFolder(1), Path.GetFileName(sFile)))
             Next
         Next
+
+        ' The notepad.exe stand-in of stubs/bin, on PATH as the README's start command puts it.
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/bin")) & ":" & Environment.GetEnvironmentVariable("PATH"))
 
         Dim Ready As New ManualResetEvent(False)
         Dim UiThread As New Thread(Sub()
@@ -51,7 +55,7 @@ Public Class ProgramFixture
         Watcher.IsBackground = True
         Watcher.Start()
 
-        If Not Ready.WaitOne(120000) Then Throw New TimeoutException("The main form did not open.")
+        If Not Ready.WaitOne(120000) Then Throw New TimeoutException("The main form did not open: " & String.Join(" / ", Messages))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -128,6 +132,14 @@ Public Module Ui
                 Else
                     Target.GetType.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
                 End If
+            End Sub)
+    End Sub
+
+    ''' <summary>Types a text into a box as a user does: the text, then a key press.</summary>
+    Public Sub KeyIn(ByVal Box As TextBox, ByVal sText As String)
+        Run(Sub()
+                Box.Text = sText
+                Box.GetType.GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, New Object() {New KeyPressEventArgs(sText.LastOrDefault)})
             End Sub)
     End Sub
 

@@ -56,6 +56,18 @@ Public Class StandIn
         Return False
     End Function
 
+    ''' <summary>Asks the game-server stand-in directly, past the program, and returns its reply lines.</summary>
+    Public Function Rcon(ByVal sCommand As String) As String
+        Dim Latin As Text.Encoding = Text.Encoding.GetEncoding(1252)
+        Using Client As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            Dim Request As Byte() = Latin.GetBytes(New String(ChrW(255), 4) & "rcon secret " & sCommand)
+            Client.Send(Request, Request.Length, New IPEndPoint(IPAddress.Loopback, CInt(Port)))
+            Client.Client.ReceiveTimeout = 5000
+            Dim From As New IPEndPoint(IPAddress.Any, 0)
+            Return Latin.GetString(Client.Receive(From)).Substring(10)
+        End Using
+    End Function
+
     Public Sub Send(ByVal sLine As String)
         MyProcess.StandardInput.WriteLine(sLine)
         MyProcess.StandardInput.Flush()
