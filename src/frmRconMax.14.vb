@@ -122,7 +122,7 @@ Partial Public Class frmRconMax
                             dgvLcmPlayers.Rows(row.Index).Cells("Greeting").Value = 0
                             dgvLcmPlayers.Rows(row.Index).Cells("PlayerColour").Value = ""
                             dgvLcmPlayers.Rows(row.Index).Cells("AddUpDate").Value = 0
-                            dgvLcmPlayers("IsAdmin", iLcmPlayerSlot).Value = 1
+                            dgvLcmPlayers("IsAdmin", row.Index).Value = 1
                         End If
                     Next
                 End If
@@ -431,7 +431,7 @@ Partial Public Class frmRconMax
                             sCmdPlayerName = sRow.Substring(InStrRev(sRow, "kickx.") + 5)
                             If sCmdPlayerName.Length = 0 Then GoTo ClearAndSkip
                             sCmdPlayerSlot = Lcm_Get_Slot_Number(sCmdPlayerName) - 1
-                            If sCmdPlayerSlot > "900" Then
+                            If CInt(sCmdPlayerSlot) > 900 Then
                                 sCmdPlayerName = Chr(34) & "Can not find player " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                             Else
@@ -455,7 +455,7 @@ Partial Public Class frmRconMax
                             sCmdPlayerName = sRow.Substring(InStrRev(sRow, "tempbanx.") + 8)
                             If sCmdPlayerName.Length = 0 Then GoTo ClearAndSkip
                             sCmdPlayerSlot = Lcm_Get_Slot_Number(sCmdPlayerName) - 1
-                            If sCmdPlayerSlot > "900" Then
+                            If CInt(sCmdPlayerSlot) > 900 Then
                                 sCmdPlayerName = Chr(34) & "Can not find player " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                             Else
@@ -477,7 +477,7 @@ Partial Public Class frmRconMax
                             sCmdPlayerName = sRow.Substring(InStrRev(sRow, "banx.") + 4)
                             If sCmdPlayerName.Length = 0 Then GoTo ClearAndSkip
                             sCmdPlayerSlot = Lcm_Get_Slot_Number(sCmdPlayerName) - 1
-                            If sCmdPlayerSlot > "900" Then
+                            If CInt(sCmdPlayerSlot) > 900 Then
                                 sCmdPlayerName = Chr(34) & "Can not find player " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                             Else
@@ -533,7 +533,7 @@ Partial Public Class frmRconMax
 
                             'We have a reason and a temp ban time
                             sCmdPlayerSlot = Lcm_Get_Slot_Number(sCmdPlayerName)
-                            If sCmdPlayerSlot > "900" Then
+                            If CInt(sCmdPlayerSlot) > 900 Then
                                 sCmdPlayerName = Chr(34) & "Can not find player " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                             Else
@@ -555,15 +555,15 @@ Partial Public Class frmRconMax
                             sCmdPlayerName = sRow.Substring(InStrRev(sRow, "kickp.") + 5)
                             If sCmdPlayerName.Length = 0 Then GoTo ClearAndSkip
                             sCmdPlayerSlot = Lcm_Get_Slot_Number_Match_Name(sCmdPlayerName)
-                            If sCmdPlayerSlot > "900" Then
+                            If CInt(sCmdPlayerSlot) > 900 Then
                                 sCmdPlayerName = Chr(34) & "Can not find player " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
-                            ElseIf sCmdPlayerSlot > "800" Then
+                            ElseIf CInt(sCmdPlayerSlot) > 800 Then
                                 sCmdPlayerName = Chr(34) & "More than 1 player has a name containing: " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                             Else
-                                sCmdPlayerName = Lcm_Get_Player_Name(sCmdPlayerSlot)
                                 sCmdPlayerSlot = sCmdPlayerSlot - 1
+                                sCmdPlayerName = Lcm_Get_Player_Name(sCmdPlayerSlot)
                                 sCmdPlayerName = sCmdPlayerName & Chr(34) & " is being kicked for violation of server rules." & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                                 Socket_Send_Message("clientkick " & sCmdPlayerSlot)
@@ -582,15 +582,15 @@ Partial Public Class frmRconMax
                             sCmdPlayerName = sRow.Substring(InStrRev(sRow, "tempbanp.") + 8)
                             If sCmdPlayerName.Length = 0 Then GoTo ClearAndSkip
                             sCmdPlayerSlot = Lcm_Get_Slot_Number_Match_Name(sCmdPlayerName)
-                            If sCmdPlayerSlot > "900" Then
+                            If CInt(sCmdPlayerSlot) > 900 Then
                                 sCmdPlayerName = Chr(34) & "Can not find player " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
-                            ElseIf sCmdPlayerSlot > "800" Then
+                            ElseIf CInt(sCmdPlayerSlot) > 800 Then
                                 sCmdPlayerName = Chr(34) & "More than 1 player has a name containing: " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                             Else
-                                sCmdPlayerName = Lcm_Get_Player_Name(sCmdPlayerSlot)
                                 sCmdPlayerSlot = sCmdPlayerSlot - 1
+                                sCmdPlayerName = Lcm_Get_Player_Name(sCmdPlayerSlot)
                                 sCmdPlayerName = sCmdPlayerName & Chr(34) & " is being temp banned for violation of server rules." & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                                 Socket_Send_Message("tempbanclient " & sCmdPlayerSlot)
@@ -609,15 +609,15 @@ Partial Public Class frmRconMax
                             sCmdPlayerName = sRow.Substring(InStrRev(sRow, "banp.") + 4)
                             If sCmdPlayerName.Length = 0 Then GoTo ClearAndSkip
                             sCmdPlayerSlot = Lcm_Get_Slot_Number_Match_Name(sCmdPlayerName)
-                            If sCmdPlayerSlot > "900" Then
+                            If CInt(sCmdPlayerSlot) > 900 Then
                                 sCmdPlayerName = Chr(34) & "Can not find player " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
-                            ElseIf sCmdPlayerSlot > "800" Then
+                            ElseIf CInt(sCmdPlayerSlot) > 800 Then
                                 sCmdPlayerName = Chr(34) & "More than 1 player has a name containing: " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                             Else
-                                sCmdPlayerName = Lcm_Get_Player_Name(sCmdPlayerSlot)
                                 sCmdPlayerSlot = sCmdPlayerSlot - 1
+                                sCmdPlayerName = Lcm_Get_Player_Name(sCmdPlayerSlot)
                                 sCmdPlayerName = sCmdPlayerName & Chr(34) & "is being banned for violation of server rules." & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                                 Socket_Send_Message("banclient " & sCmdPlayerSlot)
@@ -634,7 +634,7 @@ Partial Public Class frmRconMax
                         bChatSaid = True
                         sPlayerName = PbuconName(sRow)
                         sChatColourString = NoColour(sPlayerName)
-                        If Is_Admin_Command_Allowed(sChatColourString, "pbban") = True Then
+                        If Is_Admin_Command_Allowed(sChatColourString, "pbkick") = True Then
                             If sRow.Length < 49 Then GoTo ClearAndSkip 'The command is too short
 
                             iSecondCharsPosition = InStrRev(UCase(sRow), "PBKICKP.<") + 8
@@ -666,10 +666,10 @@ Partial Public Class frmRconMax
 
                             'We have a reason and a temp ban time
                             sCmdPlayerSlot = Lcm_Get_Slot_Number_Match_Name(sCmdPlayerName)
-                            If sCmdPlayerSlot > "900" Then
+                            If CInt(sCmdPlayerSlot) > 900 Then
                                 sCmdPlayerName = Chr(34) & "Can not find player " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
-                            ElseIf sCmdPlayerSlot > "800" Then
+                            ElseIf CInt(sCmdPlayerSlot) > 800 Then
                                 sCmdPlayerName = Chr(34) & "More than 1 player has a name containing: " & sCmdPlayerName & Chr(34)
                                 Socket_Send_Message("say " & sCmdPlayerName)
                             Else

@@ -42,6 +42,8 @@ Partial Public Class frmRconMax
 
         dtLcmChat.Clear()
         dtLcmPlayers.Clear()
+        ' Gives the emptied tables their columns and the players grid its 64 slots.
+        Set_Up_Lcm_Data_Grids()
         menuLcmHidePbucon.Checked = bLcmHidePbucon
         menuLcmAutoCheckIp.Checked = bLcmAutoCheckIp
 

@@ -60,6 +60,7 @@ Public Class ProgramFixture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If MyGameServer IsNot Nothing Then MyGameServer.Dispose()
+        If modGlobal.iPBuconProcessID <> 0 Then Process.GetProcessById(modGlobal.iPBuconProcessID).Kill()
     End Sub
 
     Private Sub Close_Dialogs()
@@ -141,6 +142,11 @@ Public Module Ui
                 Box.Text = sText
                 Box.GetType.GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, New Object() {New KeyPressEventArgs(sText.LastOrDefault)})
             End Sub)
+    End Sub
+
+    ''' <summary>Raises an event of a control as the user's action would, e.g. "OnLostFocus".</summary>
+    Public Sub Raise(ByVal Target As Control, ByVal sOnEvent As String)
+        Run(Sub() Target.GetType.GetMethod(sOnEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty}))
     End Sub
 
     ''' <summary>Calls a private member of an object on the UI thread.</summary>
