@@ -53,6 +53,8 @@ Partial Public Class frmRconMax
             System.IO.File.Delete(sFolderServerCurrent & sFilePbuconLOG)
         End If
         Append_To_Text_File("Monitoring Log File Create By " & sAppName & " - " & Now, sFolderServerCurrent & sFilePbuconLOG)
+        ' The new log is read from its first row.
+        iPbuconLogLastRow = 0
 
         'get userid/password
         sUserid = "max2." & sLcmMyIp & "." & iLcmMyPort
