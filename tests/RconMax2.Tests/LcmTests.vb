@@ -72,6 +72,10 @@ Public Class LcmTests
         Start_Monitor()
         Join("Bob")
         Chat("Bob", "hello there")
+        ' A double click on a chat row highlights that player.
+        Run(Sub() Main.dgvLcmChatData.CurrentCell = Main.dgvLcmChatData.Rows.Cast(Of DataGridViewRow).Last(Function(Row) CStr(Row.Cells("Player").Value) = "Bob").Cells("Chat"))
+        Raise(Main.dgvLcmChatData, "OnDoubleClick")
+        Assert.Equal("Bob", modGlobal.sLcmPlayerToHighLight)
         Server.Send("quick Bob QUICKMESSAGE_FOLLOW_ME")
         Assert.True(WaitUntil(Function() Chat_Rows().Contains("Q|Bob||FOLLOW_ME"), 20), String.Join(" / ", Chat_Rows()))
         Server.Send("leave Bob")
@@ -119,7 +123,7 @@ Public Class LcmTests
     <Fact>
     Public Sub Players_Grid_Kicks_Bans_Takes_Screenshots_And_Pb_Kicks()
         Start_Monitor()
-        For Each sName As String In {"Grid1", "Grid2", "Grid3"}
+        For Each sName As String In {"Grid1", "Grid2", "Grid3", "Grid4"}
             Join(sName)
         Next
         Dim iMark As Integer = Server.Mark
@@ -129,7 +133,7 @@ Public Class LcmTests
         Click(Main.cmdLcmPbScreenShotAll)
         Assert.True(Server.WaitFor(Function(sLine) sLine = "rcon: PB_SV_GetSs", iMark))
 
-        For Each Step_ As Object() In {({"Grid1", Main.cmdLcmKick, "clientkick "}), ({"Grid2", Main.cmdLcmBan, "banclient "})}
+        For Each Step_ As Object() In {({"Grid1", Main.cmdLcmKick, "clientkick "}), ({"Grid2", Main.cmdLcmBan, "banclient "}), ({"Grid4", Main.cmdLcmTempBan, "tempbanclient "})}
             Dim iPb As Integer = Slot_Of(CStr(Step_(0))) - 1
             Select_Lcm_Player(CStr(Step_(0)))
             iMark = Server.Mark

@@ -99,6 +99,11 @@ Public Class ServerGeneralTests
         Assert.True(Server_Says("rcon: map mp_dome", Sub() Click(Main.cmdMapsLoadMap)))
         Assert.Equal("mp_dome", Query("mapname"))
 
+        ' The map picture's menu loads the map with a game type.
+        Click(Main.menuMapsPicSd)
+        Assert.Equal("sd", Query("g_gametype"))
+        Assert.Equal("mp_dome", Query("mapname"))
+
         ' The game type is sent with a map restart.
         Run(Sub() Main.lbGameTypeGameType.SelectedIndex = Main.lbGameTypeGameType.FindStringExact("DM"))
         Click(Main.cmdGameTypeGameTypeSend)
