@@ -76,7 +76,6 @@ Public Class frmPbBanPlayer
         'Filter the keypress to NUMS only and BACKSPACE.
         Select Case e.KeyChar.ToString
             Case 0, 1, 2, 3, 4, 5, 6, 7, 8, 9, vbBack
-                DC.txtGameTypedmGlobalBattleChatterProbability = True 'Update server options.
             Case Else
                 e.Handled = True
         End Select

@@ -350,7 +350,8 @@ Partial Public Class frmRconMax
                 sMapFile = sMapFile & ".png"
                 If File.Exists(sFolderServerCurrent & "maps\" & sMapFile) Then
                     pbMapsMap.SizeMode = PictureBoxSizeMode.StretchImage
-                    pbMapsMap.ImageLocation = sFolderServerCurrent & "maps\" & sMapFile
+                    ' A file URL, as Mono's immediate load (WaitOnLoad) reads a plain path without mapping its backslashes.
+                    pbMapsMap.ImageLocation = New Uri(sFolderServerCurrent & "maps\" & sMapFile).AbsoluteUri
                 Else
                     ' The custom path is cleared so the placeholder image is what shows, not the
                     ' previous map's file.

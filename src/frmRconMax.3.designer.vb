@@ -523,6 +523,7 @@ Partial Class frmRconMax
         Me.pbMapsMap.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.pbMapsMap.TabIndex = 11
         Me.pbMapsMap.TabStop = False
+        Me.pbMapsMap.WaitOnLoad = True
         '
         'MenuMapsPic
         '

@@ -30,9 +30,9 @@ Module modUpdates
 
         sRxData = Version_Online_Check()
 
-        ' An empty result from Version_Online_Check means the check failed, and no comparison is
-        ' made.
-        If sRxData = "" Then
+        ' An empty or "ERROR" result from Version_Online_Check means the check failed, and no
+        ' comparison is made.
+        If sRxData = "" Or sRxData = "ERROR" Then
             sMsg = "Unable to check file versions at this time."
             sMsg &= vbCrLf
             sMsg &= "Please try again later."

@@ -148,9 +148,12 @@ Public Class LcmTests
         Assert.True(WaitUntil(Function() Application.OpenForms.OfType(Of frmPbBanPlayer).Any))
         Dim Dialog As frmPbBanPlayer = [Get](Function() Application.OpenForms.OfType(Of frmPbBanPlayer).First)
         Run(Sub() Dialog.txtReason.Text = "Camping")
+        KeyIn(Dialog.txtDuration, "45")
         iMark = Server.Mark
         Click(Dialog.cmdOk)
-        Assert.True(Server.WaitFor(Function(sLine) sLine = "rcon: pb_sv_kick " & iSlot & " 30 ""Camping""", iMark))
+        Assert.True(Server.WaitFor(Function(sLine) sLine = "rcon: pb_sv_kick " & iSlot & " 45 ""Camping""", iMark))
+        ' The duration flags no Game Type field for Send All.
+        Assert.False(modGlobal.DC.txtGameTypedmGlobalBattleChatterProbability)
     End Sub
 
     <Fact>

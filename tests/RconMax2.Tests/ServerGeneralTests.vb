@@ -87,6 +87,15 @@ Public Class ServerGeneralTests
         Assert.NotNull([Get](Function() Main.pbMapsMap.Image))
         Click(Main.cmdMapsCustom)
         Assert.Equal({"Custom One    - (mp_custom)", "Unknown Map   - (xx)"}, [Get](Function() Main.lbMaps.Items.Cast(Of String).ToArray))
+        ' A custom map's picture from the server's maps folder shows as soon as it is selected.
+        Using Picture As New Bitmap(7, 5)
+            Picture.Save(modGlobal.sFolderServerCurrent.Replace("\", "/") & "maps/mp_custom.png", Imaging.ImageFormat.Png)
+        End Using
+        Run(Sub() Main.lbMaps.SelectedIndex = 1)
+        Assert.Equal(New Size(7, 5), [Get](Function()
+                                               Main.lbMaps.SelectedIndex = 0
+                                               Return Main.pbMapsMap.Image.Size
+                                           End Function))
         Click(Main.cmdMapsBoth)
         Assert.Equal(15, [Get](Function() Main.lbMaps.Items.Count))
     End Sub

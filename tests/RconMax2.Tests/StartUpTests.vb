@@ -39,6 +39,16 @@ Public Class StartUpTests
         Assert.Equal("english.max", modGlobal.sFileLanguage)
     End Sub
 
+    <Fact>
+    Public Sub Settings_Saved_And_Read_Again_Keep_Values_The_Program_Only_Read()
+        Run(Sub()
+                RconMax2.My.MySettings.Default.Save()
+                RconMax2.My.MySettings.Default.Reload()
+            End Sub)
+        Assert.Equal("english.max", RconMax2.My.MySettings.Default.sFileLanguage)
+        Assert.Equal(Color.White, RconMax2.My.MySettings.Default.ColourDataCleanBG)
+    End Sub
+
     Private ReadOnly Property MainToolTip As ToolTip
         Get
             Return DirectCast(PrivateField(Main, "MyToolTip"), ToolTip)

@@ -6,7 +6,11 @@
 Public Class WebTests
 
     Private Shared Sub Set_Online_Version(ByVal sVersion As String)
-        Dim Start As New ProcessStartInfo("mariadb", "-e ""UPDATE \`<WEB_DATABASE_NAME>\`.check_version SET ver_value = '" & sVersion & "' WHERE ver_name = 'appverWW'""") With {.UseShellExecute = False}
+        Sql("UPDATE \`<WEB_DATABASE_NAME>\`.check_version SET ver_value = '" & sVersion & "' WHERE ver_name = 'appverWW'")
+    End Sub
+
+    Private Shared Sub Sql(ByVal sStatement As String)
+        Dim Start As New ProcessStartInfo("mariadb", "-e """ & sStatement & """") With {.UseShellExecute = False}
         Using Sql As Process = Process.Start(Start)
             Sql.WaitForExit()
             Assert.Equal(0, Sql.ExitCode)
@@ -28,6 +32,15 @@ Public Class WebTests
             Click(Main.cmdSettingsUpdatesCheck)
             Assert.Equal("RconMax(WW) OUT OF DATE" & vbCrLf & "Please download version 2.1.0", [Get](Function() Main.txtSettingsUpdates.Text))
             Assert.Contains("the latest version 2.1.0", TakeMessages().Single)
+
+            ' A version database that cannot be read is a failed check.
+            Sql("RENAME TABLE \`<WEB_DATABASE_NAME>\`.check_version TO \`<WEB_DATABASE_NAME>\`.check_version_off")
+            Try
+                Click(Main.cmdSettingsUpdatesCheck)
+                Assert.StartsWith("Unable to check file versions at this time.", [Get](Function() Main.txtSettingsUpdates.Text))
+            Finally
+                Sql("RENAME TABLE \`<WEB_DATABASE_NAME>\`.check_version_off TO \`<WEB_DATABASE_NAME>\`.check_version")
+            End Try
         Finally
             Set_Online_Version("2.0.0")
         End Try
