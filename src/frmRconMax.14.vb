@@ -1024,6 +1024,8 @@ ClearLoop:
             sGuid = ""
             sChatMessage = ""
             sBanBadWord = ""
+            sLcmPlayerBanedMessage = ""
+            sLcmPlayerBanChatWarningMessage = ""
         Next
 
         '------------------------------------------

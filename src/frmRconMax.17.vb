@@ -96,6 +96,7 @@ Partial Public Class frmRconMax
         sArray = sData.Split(CStr(Spliter))
         ' Clears the previous list; an empty first slot marks the list as empty.
         ReDim LcmWordsBad(1, 0)
+        bLcmBadWordsExist = False
         For Each sWord In sArray
             sWord = sWord.Trim
 
@@ -105,8 +106,7 @@ Partial Public Class frmRconMax
                 If LcmWordsBad(0, 0) = Nothing Then
                     LcmWordsBad(0, 0) = Mid(sWord, 1, 2)
                     LcmWordsBad(1, 0) = sWord.Remove(0, 3)
-                    ' The flag is only ever set here; a file with no valid entries leaves its
-                    ' earlier value.
+                    ' The flag is set here and cleared with the list above, so it follows what was read.
                     bLcmBadWordsExist = True
                 Else
                     ' ReDim Preserve can only grow the last dimension, so entries run along the
@@ -132,6 +132,7 @@ Partial Public Class frmRconMax
 
         sArray = sData.Split(CStr(Spliter))
         ReDim LcmWordsGood(0)
+        bLcmGoodWordsExist = False
 
         For Each sWord In sArray
             sWord = sWord.Trim
@@ -236,21 +237,24 @@ Partial Public Class frmRconMax
         LCM_Settings_Save_File()
     End Sub
 
-    Private Sub cmbLcmSettingsWarnAt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmbLcmSettingsWarnAt.MouseUp
+    Private Sub cmbLcmSettingsWarnAt_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLcmSettingsWarnAt.SelectionChangeCommitted
+        ' The user's pick only; the picked item, as .NET may still hold the old Text here.
+        iLcmWarnAt = CInt(cmbLcmSettingsWarnAt.SelectedItem)
         LCM_Settings_Save_File()
     End Sub
 
     Private Sub cmbLcmSettingsWarnAt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLcmSettingsWarnAt.SelectedIndexChanged
-        ' CInt needs every item in this list to be numeric text; saving happens on MouseUp.
+        ' CInt needs every item in this list to be numeric text; saving happens on the user's pick.
         iLcmWarnAt = CInt(cmbLcmSettingsWarnAt.Text)
     End Sub
 
-    Private Sub cmbLcmSettingsKickAt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmbLcmSettingsKickAt.MouseUp
+    Private Sub cmbLcmSettingsKickAt_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLcmSettingsKickAt.SelectionChangeCommitted
+        iLcmKickAt = CInt(cmbLcmSettingsKickAt.SelectedItem)
         LCM_Settings_Save_File()
     End Sub
 
     Private Sub cmbLcmSettingsKickAt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLcmSettingsKickAt.SelectedIndexChanged
-        ' CInt needs every item in this list to be numeric text; saving happens on MouseUp.
+        ' CInt needs every item in this list to be numeric text; saving happens on the user's pick.
         iLcmKickAt = CInt(cmbLcmSettingsKickAt.Text)
     End Sub
 

@@ -114,6 +114,10 @@ Partial Public Class frmRconMax
     End Sub
     Private Sub cmbLcmBindCheckFreq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLcmBindCheckFreq.SelectedIndexChanged
         iLcmBindCheckFreq = cmbLcmBindCheckFreq.Text
+    End Sub
+    Private Sub cmbLcmBindCheckFreq_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cmbLcmBindCheckFreq.SelectionChangeCommitted
+        ' Saved on the user's pick only, not when the settings reader sets the text.
+        iLcmBindCheckFreq = cmbLcmBindCheckFreq.SelectedItem
         Call LCM_Settings_Save_File()
     End Sub
 #End Region
@@ -347,7 +351,10 @@ Partial Public Class frmRconMax
             rowToAdd = dtRaPlayers.NewRow
             rowToAdd("Player") = sPlayer
             rowToAdd("GUID") = sGuid
+            ' The grid's new-entry row is off while the row is added, as in cmdRaLoad_Click.
+            dgvApproverPlayers.AllowUserToAddRows = False
             dtRaPlayers.Rows.Add(rowToAdd)
+            dgvApproverPlayers.AllowUserToAddRows = True
             rowToAdd = Nothing
         End If
 

@@ -124,6 +124,9 @@ Partial Public Class frmRconMax
 
         ' Reaching here means a server folder is set and the file exists. Otherwise the grid keeps
         ' its headers with no rows.
+        ' The new-entry row is off while rows are added: with it on, Mono's grid puts its current cell
+        ' on that row when the first row is added, starts a pending new row and shows it as a blank row.
+        dgvApproverPlayers.AllowUserToAddRows = False
         For Each sPlayer In alPlayers
 
             ' Every line with fewer than 10 characters is skipped, which drops blank lines such as
@@ -183,6 +186,7 @@ Partial Public Class frmRconMax
             End If
 
         Next
+        dgvApproverPlayers.AllowUserToAddRows = True
 
     End Sub
 

@@ -148,6 +148,8 @@ Module modPbuconData
         Dim sPlayerNameTag As String = "{playername}"
         Dim iStrikes As Integer = 0
         Dim bDoSecondLoopForDuplicateChars As Boolean = False
+        ' Whether each level (by Lcm_Ban_Value) is in use, from the LCM Settings boxes.
+        Dim abUseLevel() As Boolean = {False, bLcmUseOW, bLcmUseCW, bLcmUseKI, bLcmUseTI, bLcmUseBI}
         If Not bLcmBadWordsExist Then Return bReturn 'there is no list therefore nothing to check
         If bLcmGoodWordsExist And bLcmUseGoodWordList Then
             If Not bLcmExactMatchGoodWords Then
@@ -176,11 +178,11 @@ Lcm_Check_for_Bad_Word:
         iUBoundWordsBad = UBound(LcmWordsBad, 2)
         For i = 0 To iUBoundWordsBad
             If InStr(sChat, LCase(LcmWordsBad(1, i))) > 0 Then
-                sBadLevel = UCase(LcmWordsBad(0, i))
-                sBadWord = LcmWordsBad(1, i)
-                iBadLevel = Lcm_Ban_Value(sBadLevel)
-                If iBadLevel > iMaxBadLevel Then
+                iBadLevel = Lcm_Ban_Value(LcmWordsBad(0, i))
+                If iBadLevel > iMaxBadLevel And abUseLevel(iBadLevel) Then
                     iMaxBadLevel = iBadLevel
+                    sBadLevel = UCase(LcmWordsBad(0, i))
+                    sBadWord = LcmWordsBad(1, i)
                     If iMaxBadLevel = 5 Then GoTo Lcm_Commands
                 End If
             End If
@@ -199,7 +201,7 @@ Lcm_Check_for_Bad_Word:
             GoTo Lcm_Check_for_Bad_Word
         End If
 
-        If iBadLevel = 0 Then GoTo Lcm_No_Commands
+        If iMaxBadLevel = 0 Then GoTo Lcm_No_Commands
 Lcm_Commands:
         bReturn = sBadLevel & "~" & sBadWord
         sPlSlotName = Lcm_Get_Slot_Number(sPlayerName)

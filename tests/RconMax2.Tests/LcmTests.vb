@@ -235,6 +235,107 @@ Public Class LcmTests
     End Sub
 
     <Fact>
+    Public Sub The_Worst_Bad_Word_Decides_A_Clean_Line_Shows_None_And_An_Unticked_Level_Is_Not_Acted_On()
+        Start_Monitor()
+        Run(Sub() Main.txtLcmBadWords.Text = "KI|jerk" & vbCrLf & "OW|dang" & vbCrLf & "TI|rascal")
+        Click(Main.cmdLcmBadWordsSave)
+        Run(Sub() Main.chkLcmSettingsCheckChat.Checked = False)
+        Click(Main.chkLcmSettingsCheckChat)
+        Run(Sub() Main.chkLcmSettingsUseTI.Checked = True)
+        Click(Main.chkLcmSettingsUseTI)
+        Try
+            Join("Mixed")
+            Dim iPb As Integer = Slot_Of("Mixed") - 1
+            Chat("Mixed", "dang it")
+            Assert.Contains("C|Mixed|OW|dang it", Chat_Rows())
+            Chat("Mixed", "hello all")
+            Assert.Contains("C|Mixed||hello all", Chat_Rows())
+            Dim iMark As Integer = Server.Mark
+            Chat("Mixed", "you rascal")
+            Assert.Contains("C|Mixed||you rascal", Chat_Rows())
+            Thread.Sleep(1000)
+            Assert.DoesNotContain("rcon: tempbanclient " & iPb, Server.Lines(iMark))
+            Assert.True(Chat("Mixed", "you jerk dang", "rcon: clientkick " & iPb))
+        Finally
+            Click(Main.chkLcmSettingsUseTI)
+            Click(Main.chkLcmSettingsCheckChat)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub An_Emptied_Good_Word_List_Leaves_The_Monitor_Reading_Chat()
+        Start_Monitor()
+        Run(Sub() Main.txtLcmBadWords.Text = "OW|darn")
+        Click(Main.cmdLcmBadWordsSave)
+        Run(Sub() Main.chkLcmSettingsCheckChat.Checked = False)
+        Click(Main.chkLcmSettingsCheckChat)
+        Run(Sub() Main.chkLcmSettingsUseGood.Checked = False)
+        Click(Main.chkLcmSettingsUseGood)
+        Try
+            Run(Sub() Main.txtLcmGoodWords.Text = "darnel")
+            Click(Main.cmdLcmGoodWordsSave)
+            Run(Sub() Main.txtLcmGoodWords.Text = "")
+            Click(Main.cmdLcmGoodWordsSave)
+            Join("Calm")
+            Chat("Calm", "still talking")
+        Finally
+            Click(Main.chkLcmSettingsUseGood)
+            Click(Main.chkLcmSettingsCheckChat)
+            Server.Send("leave Calm")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Rights_Ticked_On_Remote_Admin_And_An_Approved_Player_Are_Saved_And_His_Chat_Is_Read()
+        Start_Monitor()
+        Dim sBoss As String = "0123456789abcdef0123456789abcdef"
+        File.WriteAllText(modGlobal.sFolderServerCurrent & "approved_players.txt", "Boss," & sBoss & ",True,False,False,False,False,False,False,False,False,False,False" & vbCrLf)
+        Run(Sub() Main.tcMax.SelectedTab = Main.tpRA)
+        Click(Main.cmdRaLoad)
+        Run(Sub() Main.dgvApproverPlayers.Rows(0).Cells("Immune").Value = True)
+        TakeMessages()
+        Click(Main.cmdRaSave)
+        Assert.Empty(TakeMessages())
+        Assert.Contains("Boss," & sBoss & ",True,True,False,", File.ReadAllText(modGlobal.sFolderServerCurrent & "approved_players.txt"))
+
+        Run(Sub() Main.tcMax.SelectedTab = Main.tpLCM)
+        Join("Fan")
+        Dim sFan As String = [Get](Function() CStr(Main.dgvLcmPlayers.Rows(Slot_Of("Fan") - 1).Cells("GUID").Value))
+        Select_Lcm_Player("Fan")
+        Raise(Main.dgvLcmPlayers, "OnDoubleClick")
+        Assert.Contains("Fan," & sFan & ",False,False,", File.ReadAllText(modGlobal.sFolderServerCurrent & "approved_players.txt"))
+        Chat("Fan", "thanks admin")
+        Server.Send("leave Fan")
+    End Sub
+
+    <Fact>
+    Public Sub Lcm_Settings_Read_On_Selecting_The_Server_Are_Not_Written_Back_And_A_Picked_Kick_At_Is_Saved()
+        ConnectTests.Connect_To_StandIn()
+        Dim sFile As String = modGlobal.sFolderServerCurrent & "lcm_settings.txt"
+        File.WriteAllText(sFile, "bindcheckerfreq=15" & vbCrLf & "archivechatdata=1" & vbCrLf & "archivedelimiter=#" & vbCrLf & "pbssmessage=1" & vbCrLf)
+        Try
+            For iTimes As Integer = 1 To 2
+                ServerTests.Select_Server("WrongPassword")
+                ServerTests.Select_Server("StandIn")
+            Next
+            Assert.True([Get](Function() Main.chkLcmSettingsArchiveChat.Checked))
+            Assert.Equal("#", [Get](Function() Main.txtLcmSettingsArchiveDelim.Text))
+            Dim sSaved As String = File.ReadAllText(sFile)
+            Assert.Contains("archivechatdata=1", sSaved)
+            Assert.Contains("archivedelimiter=#", sSaved)
+
+            Run(Sub() Main.cmbLcmSettingsKickAt.SelectedIndex = Main.cmbLcmSettingsKickAt.FindStringExact("6"))
+            Raise(Main.cmbLcmSettingsKickAt, "OnSelectionChangeCommitted")
+            Assert.Contains("kickat=6", File.ReadAllText(sFile))
+        Finally
+            File.WriteAllText(sFile, "bindcheckerfreq=10" & vbCrLf & "archivechatdata=0" & vbCrLf & "archivedelimiter=|" & vbCrLf & "pbssmessage=0" & vbCrLf & "kickat=5" & vbCrLf)
+            ServerTests.Select_Server("WrongPassword")
+            ServerTests.Select_Server("StandIn")
+            ConnectTests.Connect_To_StandIn()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Greeting_Archive_And_Lcm_Settings_Are_Kept_And_Read_Back_On_Selecting_The_Server()
         Start_Monitor()
         Run(Sub() Main.txtLcmSettingsGreeting.Text = "Hi {playername} enjoy")
