@@ -246,9 +246,10 @@ Public Class LcmTests
         Try
             Join("Mixed")
             Dim iPb As Integer = Slot_Of("Mixed") - 1
-            Chat("Mixed", "dang it")
-            Assert.Contains("C|Mixed|OW|dang it", Chat_Rows())
+            ' Both lines reach the monitor in one read of the log.
+            Server.Send("chat Mixed dang it")
             Chat("Mixed", "hello all")
+            Assert.Contains("C|Mixed|OW|dang it", Chat_Rows())
             Assert.Contains("C|Mixed||hello all", Chat_Rows())
             Dim iMark As Integer = Server.Mark
             Chat("Mixed", "you rascal")
@@ -298,6 +299,9 @@ Public Class LcmTests
         Assert.Empty(TakeMessages())
         Assert.Contains("Boss," & sBoss & ",True,True,False,", File.ReadAllText(modGlobal.sFolderServerCurrent & "approved_players.txt"))
 
+        ' Approving into an empty list.
+        File.WriteAllText(modGlobal.sFolderServerCurrent & "approved_players.txt", "")
+        Click(Main.cmdRaLoad)
         Run(Sub() Main.tcMax.SelectedTab = Main.tpLCM)
         Join("Fan")
         Dim sFan As String = [Get](Function() CStr(Main.dgvLcmPlayers.Rows(Slot_Of("Fan") - 1).Cells("GUID").Value))
