@@ -19,7 +19,8 @@ Public Class StartUpTests
             MyConnection.Open()
             Using MyCommand As New SqliteCommand("CREATE TABLE Language_Data (FormName, ControlName, TextType, TextValue);" &
                 "INSERT INTO Language_Data VALUES ('frmRconMax', 'cmdConnectConnect', 'tooltip', 'Test tooltip')," &
-                "('frmRconMax', 'menuFileExit', 'text', 'Test exit'), ('frmRconMax', 'lblConnectCurrentServer', 'text', 'Test label')", MyConnection)
+                "('frmRconMax', 'menuFileExit', 'text', 'Test exit'), ('frmRconMax', 'lblLcmSettingsKickAt', 'text', 'Test label')," &
+                "('frmServer', 'lblServerName', 'text', 'Test name')", MyConnection)
                 MyCommand.ExecuteNonQuery()
             End Using
         End Using
@@ -29,7 +30,8 @@ Public Class StartUpTests
 
         Assert.Equal("Test tooltip", [Get](Function() MainToolTip.GetToolTip(Main.cmdConnectConnect)))
         Assert.Equal("Test exit", [Get](Function() Main.menuFileExit.Text))
-        Assert.Equal("Test label:", [Get](Function() Main.lblConnectCurrentServer.Text))
+        Assert.Equal("Test label:", [Get](Function() Main.lblLcmSettingsKickAt.Text))
+        Assert.Equal("Test name:", Server_Dialog_Label())
         Assert.True([Get](Function() DirectCast(Main.menuLanguages.DropDownItems("test.max"), ToolStripMenuItem).Checked))
         Assert.False([Get](Function() DirectCast(Main.menuLanguages.DropDownItems("english.max"), ToolStripMenuItem).Checked))
         Assert.Equal("test.max", RconMax2.My.MySettings.Default.sFileLanguage)
@@ -37,7 +39,22 @@ Public Class StartUpTests
         Click([Get](Function() Main.menuLanguages.DropDownItems("english.max")))
         Assert.Equal("Connect to the selected server", [Get](Function() MainToolTip.GetToolTip(Main.cmdConnectConnect)))
         Assert.Equal("english.max", modGlobal.sFileLanguage)
+        ' English puts the designer's texts back.
+        Assert.Equal("Exit", [Get](Function() Main.menuFileExit.Text))
+        Assert.Equal("Kick At:", [Get](Function() Main.lblLcmSettingsKickAt.Text))
+        Assert.Equal("Server Name:", Server_Dialog_Label())
     End Sub
+
+    ''' <summary>Opens Add Server, reads its name label and cancels.</summary>
+    Private Shared Function Server_Dialog_Label() As String
+        Post(Sub() Main.menuServerAddServer.PerformClick())
+        Assert.True(WaitUntil(Function() Application.OpenForms.OfType(Of frmServer).Any))
+        Dim Dialog As frmServer = [Get](Function() Application.OpenForms.OfType(Of frmServer).First)
+        Dim sText As String = [Get](Function() Dialog.lblServerName.Text)
+        Click(Dialog.cmdCancel)
+        Assert.True(WaitUntil(Function() Not Application.OpenForms.OfType(Of frmServer).Any))
+        Return sText
+    End Function
 
     <Fact>
     Public Sub Settings_Saved_And_Read_Again_Keep_Values_The_Program_Only_Read()
