@@ -91,9 +91,9 @@ Partial Public Class frmRconMax
         sData = Read_Word_File("bad")
         txtLcmBadWords.Text = sData
 
-        ' Passing a String where Split takes Char uses only its first character, so lines split on
-        ' CR and each later piece keeps a leading LF that the Trim below removes.
-        sArray = sData.Split(CStr(Spliter))
+        ' Lines split on CR and on LF, as a text box under Mono ends its lines with LF alone; the
+        ' empty pieces between CR and LF are skipped below.
+        sArray = sData.Split(New Char() {vbCr, vbLf})
         ' Clears the previous list; an empty first slot marks the list as empty.
         ReDim LcmWordsBad(1, 0)
         bLcmBadWordsExist = False
@@ -130,7 +130,7 @@ Partial Public Class frmRconMax
         sData = Read_Word_File("good")
         txtLcmGoodWords.Text = sData
 
-        sArray = sData.Split(CStr(Spliter))
+        sArray = sData.Split(New Char() {vbCr, vbLf})
         ReDim LcmWordsGood(0)
         bLcmGoodWordsExist = False
 

@@ -237,7 +237,8 @@ Public Class LcmTests
     <Fact>
     Public Sub The_Worst_Bad_Word_Decides_A_Clean_Line_Shows_None_And_An_Unticked_Level_Is_Not_Acted_On()
         Start_Monitor()
-        Run(Sub() Main.txtLcmBadWords.Text = "KI|jerk" & vbCrLf & "OW|dang" & vbCrLf & "TI|rascal")
+        ' Lines end with LF alone, as a text box under Mono ends them.
+        Run(Sub() Main.txtLcmBadWords.Text = "KI|jerk" & vbLf & "OW|dang" & vbLf & "TI|rascal")
         Click(Main.cmdLcmBadWordsSave)
         Run(Sub() Main.chkLcmSettingsCheckChat.Checked = False)
         Click(Main.chkLcmSettingsCheckChat)
