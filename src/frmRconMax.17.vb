@@ -82,7 +82,6 @@ Partial Public Class frmRconMax
     End Sub
 
     Private Sub cmdLcmBadWordsReload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLcmBadWordsReload.Click
-        Const Spliter As String = vbNewLine
         Dim sData As String = ""
         Dim sArray() As String
         Dim sWord As String
@@ -121,7 +120,6 @@ Partial Public Class frmRconMax
     End Sub
 
     Private Sub cmdLcmGoodWordsReload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLcmGoodWordsReload.Click
-        Const Spliter As String = vbNewLine
         Dim sData As String = ""
         Dim sArray() As String
         Dim sWord As String

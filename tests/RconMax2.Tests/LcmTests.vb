@@ -53,6 +53,14 @@ Public Class LcmTests
         Return Server.WaitFor(Function(sLine) sLine = sServerLine, iMark)
     End Function
 
+    ''' <summary>Saves this bad word list and ticks Check Chat, as a user does on the LCM tabs.</summary>
+    Public Shared Sub Check_Chat_For(ByVal sBadWords As String)
+        Run(Sub() Main.txtLcmBadWords.Text = sBadWords)
+        Click(Main.cmdLcmBadWordsSave)
+        Run(Sub() Main.chkLcmSettingsCheckChat.Checked = False)
+        Click(Main.chkLcmSettingsCheckChat)
+    End Sub
+
     <Fact>
     Public Sub Start_And_Stop_Pbucon()
         Start_Monitor()
@@ -93,11 +101,8 @@ Public Class LcmTests
     <Fact>
     Public Sub Bad_Words_Warn_Count_Strikes_And_Kick_By_Their_Level()
         Start_Monitor()
-        Run(Sub() Main.txtLcmBadWords.Text = "OW|darn" & vbCrLf & "CW|heck" & vbCrLf & "KI|scoundrel")
-        Click(Main.cmdLcmBadWordsSave)
+        Check_Chat_For("OW|darn" & vbCrLf & "CW|heck" & vbCrLf & "KI|scoundrel")
         Assert.Equal("OW|darn" & vbCrLf & "CW|heck" & vbCrLf & "KI|scoundrel", File.ReadAllText(modGlobal.sFolderServerCurrent & "bad.txt"))
-        Run(Sub() Main.chkLcmSettingsCheckChat.Checked = False)
-        Click(Main.chkLcmSettingsCheckChat)
         Dim iKickAt As Integer = modGlobal.iLcmKickAt
         Run(Sub() modGlobal.iLcmKickAt = 3)
         Try
@@ -238,10 +243,7 @@ Public Class LcmTests
     Public Sub The_Worst_Bad_Word_Decides_A_Clean_Line_Shows_None_And_An_Unticked_Level_Is_Not_Acted_On()
         Start_Monitor()
         ' Lines end with LF alone, as a text box under Mono ends them.
-        Run(Sub() Main.txtLcmBadWords.Text = "KI|jerk" & vbLf & "OW|dang" & vbLf & "TI|rascal")
-        Click(Main.cmdLcmBadWordsSave)
-        Run(Sub() Main.chkLcmSettingsCheckChat.Checked = False)
-        Click(Main.chkLcmSettingsCheckChat)
+        Check_Chat_For("KI|jerk" & vbLf & "OW|dang" & vbLf & "TI|rascal")
         Run(Sub() Main.chkLcmSettingsUseTI.Checked = True)
         Click(Main.chkLcmSettingsUseTI)
         Try
@@ -267,10 +269,7 @@ Public Class LcmTests
     <Fact>
     Public Sub An_Emptied_Good_Word_List_Leaves_The_Monitor_Reading_Chat()
         Start_Monitor()
-        Run(Sub() Main.txtLcmBadWords.Text = "OW|darn")
-        Click(Main.cmdLcmBadWordsSave)
-        Run(Sub() Main.chkLcmSettingsCheckChat.Checked = False)
-        Click(Main.chkLcmSettingsCheckChat)
+        Check_Chat_For("OW|darn")
         Run(Sub() Main.chkLcmSettingsUseGood.Checked = False)
         Click(Main.chkLcmSettingsUseGood)
         Try
