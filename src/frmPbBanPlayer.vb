@@ -55,6 +55,10 @@ Public Class frmPbBanPlayer
         If sKickOrBan = "kick" Then
             ' Double quotes in the reason become single quotes so it stays one quoted argument,
             ' e.g. slot 3, 30 minutes: pb_sv_kick 3 30 "said 'hi'".
+            If sDuration.Trim.Length = 0 Then
+                txtDuration.Focus()
+                Exit Sub
+            End If
             sCommand = "pb_sv_kick " & sSlot & " " & sDuration & " """ & Replace(sReason, """", "'") & """"
         Else
             sCommand = "PB_SV_Ban " & sSlot & " """ & Replace(sReason, """", "'") & """"

@@ -153,6 +153,10 @@ Public Class LcmTests
         Assert.True(WaitUntil(Function() Application.OpenForms.OfType(Of frmPbBanPlayer).Any))
         Dim Dialog As frmPbBanPlayer = [Get](Function() Application.OpenForms.OfType(Of frmPbBanPlayer).First)
         Run(Sub() Dialog.txtReason.Text = "Camping")
+        ' OK with no duration sends no kick and leaves the dialog open.
+        Run(Sub() Dialog.txtDuration.Text = "")
+        Click(Dialog.cmdOk)
+        Assert.True([Get](Function() Dialog.Visible))
         KeyIn(Dialog.txtDuration, "45")
         iMark = Server.Mark
         Click(Dialog.cmdOk)
