@@ -116,9 +116,11 @@ Partial Public Class frmRconMax
         ' either box is not numeric (an empty box, for instance), public is shown as 0.
         If IsNumeric(txtServerGenMaxClients.Text) And IsNumeric(txtServerGenPrivateClients.Text) Then
             ' When private is equal to or greater than max, the difference is zero or below.
-            ' Public then keeps whatever value it showed before.
+            ' Public is then shown as 0.
             If CDbl(txtServerGenMaxClients.Text) - CDbl(txtServerGenPrivateClients.Text) > 0 Then
                 txtServerGenPublicClients.Text = CDbl(txtServerGenMaxClients.Text) - CDbl(txtServerGenPrivateClients.Text)
+            Else
+                txtServerGenPublicClients.Text = 0
             End If
         Else
             txtServerGenPublicClients.Text = 0
@@ -142,6 +144,8 @@ Partial Public Class frmRconMax
         If IsNumeric(txtServerGenMaxClients.Text) And IsNumeric(txtServerGenPrivateClients.Text) Then
             If CDbl(txtServerGenMaxClients.Text) - CDbl(txtServerGenPrivateClients.Text) > 0 Then
                 txtServerGenPublicClients.Text = CDbl(txtServerGenMaxClients.Text) - CDbl(txtServerGenPrivateClients.Text)
+            Else
+                txtServerGenPublicClients.Text = 0
             End If
         Else
             txtServerGenPublicClients.Text = 0
