@@ -257,8 +257,8 @@ Partial Public Class frmRconMax
         Dim row As Integer = dgvMapsRotation.CurrentRow.Index
         Dim rStr As String = ""
 
-        ' is it the first row (index = 0) - ignore this move
-        If row < 1 Then
+        ' is it the first row (index = 0) or an empty row - ignore this move
+        If row < 1 OrElse dgvMapsRotation.Item(0, row).Value Is Nothing Then
             Exit Sub
         End If
 
@@ -301,7 +301,7 @@ Partial Public Class frmRconMax
         Dim rStr As String = ""
 
         ' is it the last row (index = count-2) - ignore this move
-        If row = dgvMapsRotation.Rows.Count - 2 Then
+        If row >= dgvMapsRotation.Rows.Count - 2 Then
             Exit Sub
         End If
 
@@ -375,6 +375,18 @@ Partial Public Class frmRconMax
              chkMapsLuckyDipSabotage.Checked = False And chkMapsLuckyDipSearchAndDestroy.Checked = False Then
 
             MsgBox("You need to select at lease 1 game type.", MsgBoxStyle.Information, sAppName)
+            Exit Sub
+        End If
+
+        ' the repeat rule needs at least three different usable maps to choose from
+        Dim aUsableMaps As New List(Of String)
+        For Each listItem As Object In lbMaps.Items
+            Dim sItem As String = CStr(listItem)
+            sItem = Mid(Strings.Left(sItem, sItem.Length - 1), InStr(sItem, "(") + 1)
+            If sItem <> "xx" AndAlso Not aUsableMaps.Contains(sItem) Then aUsableMaps.Add(sItem)
+        Next
+        If aUsableMaps.Count < 3 Then
+            MsgBox("There are not enough maps in the list for a lucky dip.", MsgBoxStyle.Information, sAppName)
             Exit Sub
         End If
 

@@ -173,6 +173,13 @@ Public Class ServerGeneralTests
         Click(Main.cmdMapsLuckDip)
         Assert.Equal(10, [Get](Rotation).Length)
         Assert.All([Get](Rotation), Sub(sEntry) Assert.True(sEntry Like "gametype war map mp_*", sEntry))
+
+        ' Under three maps no entry can keep off the last two maps, so the rotation stays as it was.
+        Click(Main.cmdMapsCustom)
+        TakeMessages()
+        Assert.True(Main.BeginInvoke(New Action(Sub() Main.cmdMapsLuckDip.PerformClick())).AsyncWaitHandle.WaitOne(15000))
+        Assert.Equal({"There are not enough maps in the list for a lucky dip."}, TakeMessages())
+        Assert.Equal(10, [Get](Rotation).Length)
     End Sub
 
     <Fact>
