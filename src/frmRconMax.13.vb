@@ -31,6 +31,7 @@ Partial Public Class frmRconMax
             Dim aProcess() As Process = System.Diagnostics.Process.GetProcessesByName("pbucon")
             If aProcess.Length > 0 Then
                 iPBuconProcessID = aProcess(0).Id
+                Kill_PBUCON()
             Else
                 iPBuconProcessID = 0
             End If
@@ -166,6 +167,7 @@ Kill_PBUCON_ERROR:
 
         Dim sTemp As String
 
+        If lbGameTypeGameType.SelectedItem Is Nothing Then Exit Sub
         sTemp = lbGameTypeGameType.SelectedItem.ToString
         Socket_Send_Message("g_gametype " & sTemp)
         ' The map is restarted so the server applies the new game type.
