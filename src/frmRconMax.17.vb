@@ -306,6 +306,7 @@ Partial Public Class frmRconMax
         Else
             ' The grid slot is one higher than the number "tell" takes: grid slot 3 sends "tell 2
             ' ...". A player row must be selected.
+            If dgvLcmPlayers.CurrentRow Is Nothing Then Exit Sub
             iSlot = CInt(dgvLcmPlayers.Rows(dgvLcmPlayers.CurrentRow.Index).Cells("Slot").Value - 1)
             sTemp = "tell " & CStr(iSlot) & " " & sTemp
         End If
