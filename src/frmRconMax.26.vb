@@ -160,6 +160,7 @@ Partial Public Class frmRconMax
         Dim sCommand As String = "clientkick "
         Dim sMsgBoxAnswer As String = ""
 
+        If dgvLcmPlayers.CurrentRow Is Nothing Then Exit Sub
         sPlayer = dgvLcmPlayers.CurrentRow.Cells("Player").Value
         ' The grid's Slot is one higher than the number sent here. For example, Slot 5 sends
         ' "clientkick 4". The screenshot command below sends Slot unchanged, so the two must not
@@ -178,6 +179,7 @@ Partial Public Class frmRconMax
         Dim sCommand As String = "tempbanclient "
         Dim sMsgBoxAnswer As String = ""
 
+        If dgvLcmPlayers.CurrentRow Is Nothing Then Exit Sub
         sPlayer = dgvLcmPlayers.CurrentRow.Cells("Player").Value
         sSlot = dgvLcmPlayers.CurrentRow.Cells("Slot").Value - 1
         sCommand = sCommand & sSlot
@@ -193,6 +195,7 @@ Partial Public Class frmRconMax
         Dim sCommand As String = "banclient "
         Dim sMsgBoxAnswer As String = ""
 
+        If dgvLcmPlayers.CurrentRow Is Nothing Then Exit Sub
         sPlayer = dgvLcmPlayers.CurrentRow.Cells("Player").Value
         sSlot = dgvLcmPlayers.CurrentRow.Cells("Slot").Value - 1
         sCommand = sCommand & sSlot
@@ -208,6 +211,7 @@ Partial Public Class frmRconMax
         Dim sSlot As String = "999"
 
         sCommand = "PB_SV_GetSs "
+        If dgvLcmPlayers.CurrentRow Is Nothing Then Exit Sub
         sPlayer = dgvLcmPlayers.CurrentRow.Cells("Player").Value
         ' Unlike kick and ban, the slot goes out exactly as shown in the grid. For example, Slot 5
         ' sends "PB_SV_GetSs 5".
@@ -221,6 +225,7 @@ Partial Public Class frmRconMax
     End Sub
     Private Sub cmdLcmPbBan_Click(sender As Object, e As EventArgs) Handles cmdLcmPbBan.Click
         ' The ban dialog opens only for a row with a player name.
+        If dgvLcmPlayers.CurrentRow Is Nothing Then Exit Sub
         If dgvLcmPlayers.CurrentRow.Cells("Player").Value <> "" Then frmPbBanPlayer.ShowDialog()
     End Sub
     Private Sub cmdLcmPbScreenShotAll_Click(sender As Object, e As EventArgs) Handles cmdLcmPbScreenShotAll.Click
@@ -236,6 +241,7 @@ Partial Public Class frmRconMax
     End Sub
     Private Sub cmdLcmPbKick_Click(sender As Object, e As EventArgs) Handles cmdLcmPbKick.Click
         ' Opens the same dialog as the PB ban button.
+        If dgvLcmPlayers.CurrentRow Is Nothing Then Exit Sub
         If dgvLcmPlayers.CurrentRow.Cells("Player").Value <> "" Then frmPbBanPlayer.ShowDialog()
     End Sub
     Private Sub txtGameTypeDmGlobalBattleChatterProbability_TextChanged(sender As Object, e As EventArgs) Handles txtGameTypeDmGlobalBattleChatterProbability.TextChanged
@@ -283,9 +289,12 @@ Partial Public Class frmRconMax
 
         sBadColour = dgvLcmChatData.Item("Bad", e.RowIndex).Value
 
-        ' Only the first two characters of Bad decide the colour. For example, "OW" gives yellow,
-        ' "CW" or anything starting with "(X" gives orange, and "BI" or "KI" gives red.
-        If sBadColour.Length > 2 Then sBadColour = Mid(sBadColour, 1, 2)
+        ' Only the first two characters of Bad, or four for a bracketed marker, decide the
+        ' colour. For example, "OW" or "(OW)" gives yellow, "CW" or anything starting with "(X"
+        ' gives orange, and "BI" or "KI" gives red.
+        If sBadColour.Length > 2 Then
+            If sBadColour.StartsWith("(") Then sBadColour = Mid(sBadColour, 1, 4) Else sBadColour = Mid(sBadColour, 1, 2)
+        End If
 
         If sBadColour <> "" Then
             If InStr(sBadColour, "(X") Then
@@ -327,6 +336,7 @@ Partial Public Class frmRconMax
         Dim sGuid As String = ""
         Dim sMsgBoxAnswer As String = ""
 
+        If dgvLcmPlayers.CurrentRow Is Nothing Then Exit Sub
         iRow = dgvLcmPlayers.CurrentRow.Index
 
         ' Rows with no GUID cannot be approved, so no question is asked and the answer stays
