@@ -161,7 +161,7 @@ Partial Public Class frmRconMax
                             Next iCounter
 
                             ' Loop through the aThisPlayer array and add the values to dtPlayers
-                            For iCounter = 0 To iTotal
+                            For iCounter = 0 To Math.Min(iTotal, iMax)
 
                                 ' Fields map to columns by position: field 0 is Player, field 1 is
                                 ' GUID, and fields 2 to 12 are Enabled through PbKick. A right
@@ -377,13 +377,16 @@ Partial Public Class frmRconMax
         Dim sFileFull As String
         Dim sFileSmall As String
         Dim sErrSource As String = "FTP After Select Pic File"
+        Dim oOldImage As System.Drawing.Image = picBoxFtpViewFile.Image
 
         ' Reset our default
         txtFtpViewTextFile.Text = ""
         txtFtpViewTextFile.Visible = False
+        cmdFtpFileViewerSave.Enabled = False
 
         picBoxFtpViewFile.Visible = True
         picBoxFtpViewFile.Image = My.Resources.maxsplash
+        If oOldImage IsNot Nothing Then oOldImage.Dispose()
 
         ' Get the file meta data
         sFileSmall = e.Node.Text
@@ -563,6 +566,7 @@ errPROC:
         Write_To_Error_Log(sErrSource, Err().Number, Err().Description & vbCrLf & "File Full Path: " & sFileFull)
         ' The stream is Nothing if the failure happened before it was opened.
         If IsNothing(FileLogStream) = False Then FileLogStream.Close()
+        Me.Cursor = Cursors.Default
         txtFtpViewTextFile.Visible = False
         picBoxFtpViewFile.Image = My.Resources.maxsplash
         picBoxFtpViewFile.Visible = True
