@@ -192,6 +192,7 @@ ProcError:
         If IO.File.Exists(sFilename) Then
             Dim sr As New IO.StreamReader(sFilename)
             Dim strStream = sr.ReadToEnd()
+            sr.Close()
             Dim strArray(), currentItem, DoIt() As String
             ' Split gets only the first character of vbNewLine, a carriage return, so every line
             ' after the first keeps its leading line feed. The Trim calls below remove it, so keys
