@@ -1031,10 +1031,10 @@ ERROR_OUT:
             sFileName = sFileName.Replace("." & sFileType, "")
 
             ' sFoldersServerName and sFolderUserMaps are shared fields, not locals. When the loop
-            ' ends they hold the folders of the last file listed, whether or not that file was
-            ' shown. sFoldersServer must end in a backslash; for 3.txt this gives sFoldersServer &
-            ' "Server_3\". The two default-file calls after this run for every file found, before
-            ' the numeric .txt filter below.
+            ' ends they hold the folders of the last numeric .txt file listed. sFoldersServer must
+            ' end in a backslash; for 3.txt this gives sFoldersServer & "Server_3\". Files that
+            ' fail the numeric .txt filter below are skipped here, before the two default-file calls.
+            If Not (IsNumeric(sFileName) And (sFileType = "txt")) Then Continue For
             sFoldersServerName = sFoldersServer & "Server_" & sFileName & "\"
 
             '-------------------------------------------------------------------------------------------
