@@ -80,6 +80,8 @@ Public Class frmServer
 
         sSQL = "SELECT FormName, ControlName, TextType, TextValue FROM Language_Data WHERE FormName = """ & FormName & """"
 
+        ' A missing table or an unreadable row ends the load; the texts already set stay.
+        On Error GoTo Load_Language_Error
         MyCommand = New OleDb.OleDbCommand(sSQL, MyConnection)
         MyDataReader = MyCommand.ExecuteReader
 
@@ -174,6 +176,11 @@ Public Class frmServer
         End If
 
         Close_Database()
+        Exit Sub
+
+Load_Language_Error:
+        If Not MyDataReader Is Nothing Then MyDataReader.Close()
+        Close_Database()
     End Sub
 #End Region
 
@@ -192,6 +199,8 @@ Public Class frmServer
         Dim MsgText As String = ""
         Dim CreatedFileName As String = ""
         Dim strCentuple As String
+        Dim bOctet As Byte
+        Dim uPort As UShort
 
         ' Trim rejects names made only of spaces, but the untrimmed text is what gets saved.
         If txtServerName.Text.Trim.Length = 0 Then
@@ -210,7 +219,7 @@ Public Class frmServer
             strArray = txtServerIP.Text.Split("."c)
             If UBound(strArray) = 3 Then
                 For Each strCentuple In strArray
-                    If Not IsNumeric(strCentuple) Then
+                    If Not Byte.TryParse(strCentuple, Globalization.NumberStyles.None, Globalization.CultureInfo.InvariantCulture, bOctet) Then
                         MsgText = "You must enter a valid Server IP Address."
                         MsgBox(MsgText, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, sAppName)
                         txtServerIP.Focus()
@@ -232,7 +241,7 @@ Public Class frmServer
             Exit Sub
         Else
             ' The KeyPress filter does not cover pasted text, so the value is still checked here.
-            If Not IsNumeric(txtServerPort.Text) Then
+            If Not UShort.TryParse(txtServerPort.Text, Globalization.NumberStyles.None, Globalization.CultureInfo.InvariantCulture, uPort) Then
                 MsgText = "You must enter a valid Server Port Number."
                 MsgBox(MsgText, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, sAppName)
                 txtServerPort.Focus()
