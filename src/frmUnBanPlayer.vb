@@ -172,6 +172,12 @@ DataError:
 
         End Select
 
+        ' Release the reader and the connection that the error skipped past.
+        On Error GoTo -1
+        On Error Resume Next
+        If MyDataReader IsNot Nothing Then MyDataReader.Close()
+        Call Close_Database()
+
         sMsg = "There was an error during the " & sFunction & " process." & vbCrLf
         sMsg = sMsg & "If it persists please check the " & sAppName & " Wiki for help" & vbCrLf
         sMsg = sMsg & "You may also go to the support " & sAppName & " forum for help."
