@@ -840,7 +840,7 @@ ErrorHandler:
     objReader.Close()
     objReader.Dispose()
     For Each objItem As String In sItem  ' Loop thru all the items in the array
-      sItemDetails = objItem.Split(Chr(124))
+      sItemDetails = objItem.Replace(vbLf, "").Split(Chr(124))
       If sItemDetails(0) = "" Then Continue For
 
       ' Button text is limited to 15 characters and message text to 200, both in the array and on

@@ -162,6 +162,12 @@ Public Class PlayersTests
         Assert.Contains("6|Hello|Hello there", File.ReadAllText(modGlobal.sFolderServerCurrent & "player_quick_message.txt"))
         Click(Main.cmdPlayerMsg6)
         Assert.Equal("Hello there", [Get](Function() Main.txtPlayerMessageText.Text))
+
+        ' A file edited by hand may hold a blank line.
+        Dim sFile As String = modGlobal.sFolderServerCurrent & "player_quick_message.txt"
+        File.WriteAllText(sFile, File.ReadAllText(sFile).Replace("6|Hello|Hello there", vbCrLf & "6|Bye|Bye now"))
+        Run(Sub() modFiles.Player_Quick_Messages_Read_File())
+        Assert.Equal("Bye", [Get](Function() Main.cmdPlayerMsg6.Text))
         Server.Send("leave Listener")
     End Sub
 
