@@ -103,9 +103,9 @@ Module modProcessRxData
                                         ' the value, so multi-digit values are seen by their last
                                         ' digit only.
                                         sData = Microsoft.VisualBasic.Right(sMsg, 1)
-                                        ' The one-character string is compared with the number 0,
+                                        ' The one-character string is compared with the text "0",
                                         ' so only a final "0" unchecks the box.
-                                        If sData = 0 Then
+                                        If sData = "0" Then
                                             frmRconMax.chkServerGenShowEnemiesCompass.Checked = False
                                         Else
                                             frmRconMax.chkServerGenShowEnemiesCompass.Checked = True
@@ -115,7 +115,7 @@ Module modProcessRxData
                                         ' compass setting above.
                                         sVariable = "sv_disableclientconsole"
                                         sData = Microsoft.VisualBasic.Right(sMsg, 1)
-                                        If sData = 0 Then
+                                        If sData = "0" Then
                                             frmRconMax.chkServerGenDisableClientConsole.Checked = False
                                         Else
                                             frmRconMax.chkServerGenDisableClientConsole.Checked = True
