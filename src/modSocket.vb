@@ -77,7 +77,8 @@ ERROR_HANDLER:
 
     ''' <summary>
     ''' Runs on its own thread. The loop has no exit condition, so it ends only when Receive or the
-    ''' handler raises an error, usually because the socket was closed.
+    ''' handler raises an error other than a socket error on an open socket, usually because the
+    ''' socket was closed.
     ''' </summary>
     Public Sub Get_Server_Data()
         On Error GoTo ERROR_HANDLER
@@ -85,8 +86,10 @@ ERROR_HANDLER:
         Dim MyRemoteEP As New System.Net.IPEndPoint(System.Net.IPAddress.Any, 0)
         Dim buff As Byte() = MyUdpSocket.Receive(MyRemoteEP)
         Dim ASCII_TextRx As String = System.Text.Encoding.ASCII.GetString(buff)
+        RaiseEvent DataArrival(Parse_Received_Bytes(buff))
 
         Dim sMessage As String = ""
+RECEIVE_LOOP:
         Do While True
             ' Receive blocks until a datagram arrives and overwrites MyRemoteEP with the sender's
             ' address.
@@ -105,7 +108,12 @@ ERROR_HANDLER:
         Dim ErrNum As Integer = Err.Number
         Select Case ErrNum
             Case 5 'INTENTIONAL ABORT
-
+                ' A socket error also comes as 5. One on a socket still open, such as an unreachable
+                ' port, does not end the thread.
+                Dim SockEx As SocketException = TryCast(Err.GetException(), SocketException)
+                If (SockEx Is Nothing) = False AndAlso SockEx.SocketErrorCode <> SocketError.Interrupted AndAlso (MyUdpSocket.Client Is Nothing) = False Then
+                    Resume RECEIVE_LOOP
+                End If
             Case Else
                 MsgBox("Error " & CStr(Err.Number) & vbCrLf & Err.Description & vbCrLf & "Occured in " & sProcName)
         End Select

@@ -38,6 +38,14 @@ Public Class ConnectTests
         Dim sReply As String = Console_Command("sv_hostname", """sv_hostname"" is:")
         Assert.Contains("""sv_hostname"" is: """, sReply)
         Assert.Contains("sv_hostname", [Get](Function() Main.txtConnectMessage.AutoCompleteCustomSource.Cast(Of String).ToList))
+
+        ' A port with no server makes one receive fail; the server's replies still come after it.
+        If ServerTests.Server_Node("NoServer") Is Nothing Then ServerTests.Add_Server("NoServer", "127.0.0.1", StandIn.Free_Port.ToString, "secret")
+        ServerTests.Select_Server("NoServer")
+        Click(Main.cmdConnectConnect)
+        Thread.Sleep(1000)
+        Connect_To_StandIn()
+        Console_Command("g_gametype", """g_gametype"" is:")
     End Sub
 
     <Fact>
