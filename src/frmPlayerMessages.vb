@@ -101,6 +101,8 @@ Public Class frmPlayerMessages
         MySearchString = "SELECT FormName, ControlName, TextType, TextValue FROM Language_Data WHERE " & _
         "FormName = " & Chr(34) & MyFormName & Chr(34)
 
+        ' A missing table or an unreadable row ends the load; the texts already set stay.
+        On Error GoTo Load_Language_Error
         MyCommand = New System.Data.OleDb.OleDbCommand(MySearchString, MyConnection)
         MyDataReader = MyCommand.ExecuteReader
 
@@ -223,6 +225,11 @@ Public Class frmPlayerMessages
             MyToolTip.Active = False
         End If
 
+        Call Close_Database()
+        Exit Sub
+
+Load_Language_Error:
+        If Not MyDataReader Is Nothing Then MyDataReader.Close()
         Call Close_Database()
 
     End Sub

@@ -785,36 +785,41 @@ Partial Public Class frmRconMax
 
         Open_Database(sDataBasePath)
 
-        MyCommand = New OleDb.OleDbCommand("SELECT ControlName, TextType, TextValue FROM Language_Data WHERE FormName = ?", MyConnection)
-        MyCommand.Parameters.AddWithValue("@FormName", Me.Name)
-        MyDataReader = MyCommand.ExecuteReader
+        Try
+            MyCommand = New OleDb.OleDbCommand("SELECT ControlName, TextType, TextValue FROM Language_Data WHERE FormName = ?", MyConnection)
+            MyCommand.Parameters.AddWithValue("@FormName", Me.Name)
+            MyDataReader = MyCommand.ExecuteReader
 
-        While MyDataReader.Read = True
-            If IsDBNull(MyDataReader.Item("TextValue")) Then Continue While
-            sTextValue = CStr(MyDataReader.Item("TextValue")).Replace("<CR>", ControlChars.NewLine)
-            If sTextValue = "" Then Continue While
-            sControlName = CStr(MyDataReader.Item("ControlName"))
-            sTextType = CStr(MyDataReader.Item("TextType"))
+            While MyDataReader.Read = True
+                If IsDBNull(MyDataReader.Item("TextValue")) Then Continue While
+                sTextValue = CStr(MyDataReader.Item("TextValue")).Replace("<CR>", ControlChars.NewLine)
+                If sTextValue = "" Then Continue While
+                sControlName = CStr(MyDataReader.Item("ControlName"))
+                sTextType = CStr(MyDataReader.Item("TextType"))
 
-            For Each c As Control In Me.Controls.Find(sControlName, True)
-                If sTextType = "tooltip" Then
-                    MyToolTip.SetToolTip(c, sTextValue)
-                ElseIf TypeOf c Is Label Then
-                    c.Text = sTextValue & ":"
-                Else
-                    c.Text = sTextValue
-                End If
-            Next
+                For Each c As Control In Me.Controls.Find(sControlName, True)
+                    If sTextType = "tooltip" Then
+                        MyToolTip.SetToolTip(c, sTextValue)
+                    ElseIf TypeOf c Is Label Then
+                        c.Text = sTextValue & ":"
+                    Else
+                        c.Text = sTextValue
+                    End If
+                Next
 
-            For Each MyItem As ToolStripItem In MenuItems.Where(Function(Item) Item.Name = sControlName)
-                If sTextType = "tooltip" Then
-                    MyItem.ToolTipText = sTextValue
-                Else
-                    MyItem.Text = sTextValue
-                End If
-            Next
-        End While
-        MyDataReader.Close()
+                For Each MyItem As ToolStripItem In MenuItems.Where(Function(Item) Item.Name = sControlName)
+                    If sTextType = "tooltip" Then
+                        MyItem.ToolTipText = sTextValue
+                    Else
+                        MyItem.Text = sTextValue
+                    End If
+                Next
+            End While
+            MyDataReader.Close()
+        Catch ex As Exception
+            ' A missing table or an unreadable row ends the load; the texts already set stay.
+            If MyDataReader IsNot Nothing Then MyDataReader.Close()
+        End Try
 
         MyToolTip.Active = bUseToolTips
 
