@@ -304,17 +304,17 @@ ERROR_HANDLER:
             Case Else
                 'Add a message in the Admin window
                 If bUseMessageSeperator And bAdminMessages Then
-                    frmRconMax.lbAdminMessages.Items.Add("++++++++++++++++++++++++++++++++++++++++")
+                    frmRconMax.lbAdminMessages.Items.Add(sMessageSeperator)
                 End If
                 If bAdminMessages Then
                     frmRconMax.lbAdminMessages.Items.Add("+++ " & sCommand)
                 End If
                 If bUseMessageSeperator And bAdminMessages Then
-                    frmRconMax.lbAdminMessages.Items.Add("++++++++++++++++++++++++++++++++++++++++")
+                    frmRconMax.lbAdminMessages.Items.Add(sMessageSeperator)
                 End If
         End Select
 
-        sMessage = "ÿÿÿÿrcon " & sCurrentServerRconPassword & " " & sCommand
+        sMessage = sRconPreFix & " " & sCurrentServerRconPassword & " " & sCommand
 
         ' Encoding.Default is the machine's ANSI code page, so the bytes sent for the header
         ' characters and for any non-ASCII password or command depend on that setting.
