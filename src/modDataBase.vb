@@ -240,16 +240,16 @@ errexit:
         ' Engine Type 5 writes the copy in Jet 4.0 format. The password is the same as the
         ' source's, so later opens keep working.
         Dim db As New JetEngine
-        db.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFolderServerCurrent & "rconmax_datafile_0001.max;Jet OLEDB:Database Password=YOUR_DB_PASSWORD", _
-        "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFolderServerCurrent & "new_rconmax_datafile_0001.max;Jet OLEDB:Engine Type=5; Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Jet OLEDB:Encrypt Database=TRUE")
+        db.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFolderServerCurrent & sDbName & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD", _
+        "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFolderServerCurrent & "new_" & sDbName & ";Jet OLEDB:Engine Type=5; Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Jet OLEDB:Encrypt Database=TRUE")
 
         Try
             ' The original is deleted only when the new copy exists, so a compact that produced no
             ' file leaves the original in place. If the compact call itself throws, the exception
             ' leaves this sub before the reopen below.
-            If IO.File.Exists(sFolderServerCurrent & "new_rconmax_datafile_0001.max") Then
-                IO.File.Delete(sFolderServerCurrent & "rconmax_datafile_0001.max")
-                IO.File.Move(sFolderServerCurrent & "new_rconmax_datafile_0001.max", sFolderServerCurrent & "rconmax_datafile_0001.max")
+            If IO.File.Exists(sFolderServerCurrent & "new_" & sDbName) Then
+                IO.File.Delete(sFolderServerCurrent & sDbName)
+                IO.File.Move(sFolderServerCurrent & "new_" & sDbName, sFolderServerCurrent & sDbName)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -257,7 +257,7 @@ errexit:
 
         ' Reopens whether or not the swap happened, so MyConnection always points at the same file
         ' name.
-        Open_Database(sFolderServerCurrent & "rconmax_datafile_0001.max")
+        Open_Database(sFolderServerCurrent & sDbName)
     End Sub
 
 End Module
