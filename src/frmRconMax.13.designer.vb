@@ -1,4 +1,0 @@
-Partial Class frmRconMax
-    Inherits System.Windows.Forms.Form
-
-End Class
