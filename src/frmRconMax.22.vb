@@ -14,8 +14,8 @@ Partial Public Class frmRconMax
 	''' </summary>
 	Private Sub txtGameTypeCtfScoreLimit_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtGameTypeCtfScoreLimit.KeyPress
 		Select Case eventArgs.KeyChar.ToString
-			' With Option Strict Off the key's text is compared with the integer cases as a
-			' number, so "7" matches 7, while minus and backspace match as strings.
+			' Select Case turns the integer cases into text to compare them with the key's text, so
+			' "7" matches 7, and minus and backspace match as strings.
 			Case 0, 1, 2, 3, 4, 5, 6, 7, 8, 9, "-", vbBack
 				' KeyPress fires before the character reaches the box, so the flag and colours are
 				' set even when the key leaves the text unchanged, such as backspace in an empty
