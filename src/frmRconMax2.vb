@@ -1035,35 +1035,33 @@ ERROR_OUT:
 
             sFileName = sFileName.Replace("." & sFileType, "")
 
-            ' sFoldersServerName and sFolderUserMaps are shared fields, not locals. When the loop
-            ' ends they hold the folders of the last numeric .txt file listed. sFoldersServer must
-            ' end in a backslash; for 3.txt this gives sFoldersServer & "Server_3\". Files that
-            ' fail the numeric .txt filter below are skipped here, before the two default-file calls.
-            If Not (IsNumeric(sFileName) And (sFileType = "txt")) Then Continue For
-            sFoldersServerName = sFoldersServer & "Server_" & sFileName & "\"
-
-            '-------------------------------------------------------------------------------------------
-            ' Check to see the Quick (query) message file exists if not create it
-            '-------------------------------------------------------------------------------------------
-
-            Player_Quick_Messages_Create_Default_File(sFoldersServerName)
-
-            '-------------------------------------------------------------------------------------------
-            ' Check to see the Auto Connection/Last Conection file exists if not create it
-            '-------------------------------------------------------------------------------------------
-
-            Auto_Connet_Create_Default_File(sFoldersServerName)
-
-            '-------------------------------------------------------------------------------------------
-            ' Set the maps folder for this user
-            '-------------------------------------------------------------------------------------------
-
-            sFolderUserMaps = sFoldersServerName & "maps\"
-
-
             ' Only files with a numeric name and a "txt" extension become tree entries. The
             ' comparison is exact, so "3.TXT" is left out.
             If IsNumeric(sFileName) And (sFileType = "txt") Then
+
+                ' sFoldersServerName and sFolderUserMaps are shared fields, not locals. When the loop
+                ' ends they hold the folders of the last numeric .txt file listed. sFoldersServer must
+                ' end in a backslash; for 3.txt this gives sFoldersServer & "Server_3\".
+                sFoldersServerName = sFoldersServer & "Server_" & sFileName & "\"
+
+                '-------------------------------------------------------------------------------------------
+                ' Check to see the Quick (query) message file exists if not create it
+                '-------------------------------------------------------------------------------------------
+
+                Player_Quick_Messages_Create_Default_File(sFoldersServerName)
+
+                '-------------------------------------------------------------------------------------------
+                ' Check to see the Auto Connection/Last Conection file exists if not create it
+                '-------------------------------------------------------------------------------------------
+
+                Auto_Connet_Create_Default_File(sFoldersServerName)
+
+                '-------------------------------------------------------------------------------------------
+                ' Set the maps folder for this user
+                '-------------------------------------------------------------------------------------------
+
+                sFolderUserMaps = sFoldersServerName & "maps\"
+
 
                 ' CreateDirectory also creates the Server_ folder if it is missing.
                 If Not Directory.Exists(sFolderUserMaps) Then
