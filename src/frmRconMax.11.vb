@@ -300,7 +300,7 @@ Partial Public Class frmRconMax
         Dim row As Integer = dgvMapsRotation.CurrentRow.Index
         Dim rStr As String = ""
 
-        ' is it the last row (index = count-2) - ignore this move
+        ' is it the last row (index = count-2) or the empty row below it - ignore this move
         If row >= dgvMapsRotation.Rows.Count - 2 Then
             Exit Sub
         End If
