@@ -133,9 +133,14 @@ Partial Public Class frmRconMax
             ' the one after a trailing CRLF.
             If sPlayer.Length >= 10 Then
 
-                ' The split is on commas, so a comma inside a player name shifts every later
-                ' field.
+                ' The split is on commas. A save writes 13 fields, so any more come from commas
+                ' inside the player name, and the leading fields are joined back into it.
                 aPlayer = sPlayer.Split(",")
+                iTotal = UBound(aPlayer) - iMax
+                If iTotal > 0 Then
+                    aPlayer(iTotal) = String.Join(",", CType(aPlayer, String()), 0, iTotal + 1)
+                    aPlayer = CType(aPlayer, String()).Skip(iTotal).ToArray
+                End If
 
                 ' UBound gives the last index, so "name,guid" gives 1.
                 iTotal = UBound(aPlayer)

@@ -303,6 +303,12 @@ Public Class LcmTests
         Assert.Empty(TakeMessages())
         Assert.Contains("Boss," & sBoss & ",True,True,False,", File.ReadAllText(modGlobal.sFolderServerCurrent & "approved_players.txt"))
 
+        ' A name holding a comma is saved and read back whole.
+        Run(Sub() Main.dgvApproverPlayers.Rows(0).Cells("Player").Value = "Boss, Jr")
+        Click(Main.cmdRaSave)
+        Click(Main.cmdRaLoad)
+        Assert.Equal({"Boss, Jr", sBoss}, [Get](Function() {CStr(Main.dgvApproverPlayers.Rows(0).Cells("Player").Value), CStr(Main.dgvApproverPlayers.Rows(0).Cells("GUID").Value)}))
+
         ' Approving into an empty list.
         File.WriteAllText(modGlobal.sFolderServerCurrent & "approved_players.txt", "")
         Click(Main.cmdRaLoad)
